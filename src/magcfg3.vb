@@ -1,0 +1,157 @@
+Public Class magcfg3
+    ''' <summary>
+    ''' This stays True until InitializeComponent finishes, so the designer's default radio choice
+    ''' is not written to config.
+    ''' </summary>
+    Dim IsInitializing As Boolean = True
+    Dim optCFG3_1(0 To 3) As RadioButton
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Public Sub New()
+        InitializeComponent()
+        IsInitializing = False
+    End Sub
+
+    Private Sub ChkMSRMem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkMSRMem.CheckedChanged
+        If Not IsInitializing Then
+            Dim retValue As Short
+            Dim Offset As Short
+            Dim Bitfield As Short
+
+            If ChkMSRMem.CheckState = CheckState.Checked Then
+                Offset = 25
+                Bitfield = 2
+                retValue = 2
+                Call config.SetBit(Offset, Bitfield, retValue)
+            Else
+                Bitfield = 25
+                ' The variable names are swapped here, but the call still passes byte 25, mask 2
+                ' and value 0.
+                Offset = 2
+                retValue = 0
+                Call config.SetBit(Bitfield, Offset, retValue)
+            End If
+        End If
+    End Sub
+
+    Private Sub ChkNotebook_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkNotebook.CheckedChanged
+        Dim retValue As Short
+        Dim Offset As Short
+        Dim Bitfield As Short
+        If Not IsInitializing Then
+            If ChkNotebook.CheckState = CheckState.Checked Then
+                Offset = 25
+                Bitfield = 8
+                retValue = 8
+                Call config.SetBit(Offset, Bitfield, retValue)
+            Else
+                Bitfield = 25
+                ' As above, this still passes byte 25, mask 8 and value 0.
+                Offset = 8
+                retValue = 0
+                Call config.SetBit(Bitfield, Offset, retValue)
+            End If
+        End If
+    End Sub
+
+    Private Sub cmdDefault31_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDefault31_2.Click
+        Dim Idx As Byte
+        ' Bits &HC0 of byte &H1A hold the interface mode. Dividing by &H40 gives its index, so
+        ' &H80 gives 2 (RS232 mode).
+        Idx = config.GetDefaultBit(&H1AS, &HC0) / &H40
+        ' No button exists for index 3, so that value is shown as USB mode.
+        If Idx = 3 Then Idx = 1
+        Call SetoptCfg3_1(Idx)
+        ' CheckState 0 is Unchecked and 1 is Checked, so &H2 / &H2 gives Checked.
+        ChkMSRMem.CheckState = config.GetDefaultBit(&H19S, &H2) / &H2
+        ChkNotebook.CheckState = config.GetDefaultBit(&H19S, &H8) / &H8
+    End Sub
+    Private Sub magcfg3_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        config.loadflag = &H0
+        MDIMain.mnuMagDefault.Enabled = True
+        MDIMain.mnuMagInterface.Checked = False
+    End Sub
+
+    Private Sub magcfg3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim Idx As Byte
+        ' This is set to &H8 while the form is open and cleared on close. The default menu is
+        ' disabled for the same span.
+        config.loadflag = &H8
+        MDIMain.mnuMagInterface.Checked = True
+        MDIMain.mnuMagDefault.Enabled = False
+        txtDeviceName.Text = config.DeviceName
+        txtUserName.Text = config.UserName
+        txtDate.Text = config.BuildingDate
+        txtDescription.Text = config.Description
+        Idx = config.GetBit(&H1AS, &HC0) / &H40
+        If Idx = 3 Then Idx = 1
+        Call SetoptCfg3_1(Idx)
+        ChkMSRMem.CheckState = config.GetBit(&H19S, &H2) / &H2
+        ChkNotebook.CheckState = config.GetBit(&H19S, &H8) / &H8
+    End Sub
+
+
+    ''' <summary>
+    ''' An index outside 0 to 2 leaves the selection unchanged.
+    ''' </summary>
+    Private Sub SetoptCfg3_1(ByVal idx As Byte)
+        Select Case idx
+            Case 0
+                optCFG3_1_0.Checked = True
+            Case 1
+                optCFG3_1_1.Checked = True
+            Case 2
+                optCFG3_1_2.Checked = True
+        End Select
+    End Sub
+    ''' <summary>
+    ''' This also runs for the button being cleared, since rb.Checked is not tested.
+    ''' </summary>
+    Private Sub optCFG3_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optCFG3_1_1.CheckedChanged, optCFG3_1_2.CheckedChanged, optCFG3_1_0.CheckedChanged
+        Dim Tag As String
+        Dim retValue As Short
+        Dim Offset As Short
+        Dim Bitfield As Short
+
+        If Not IsInitializing Then
+            Dim rb As RadioButton = CType(sender, RadioButton)
+            Tag = CType(rb.Name, String)
+            Select Case Tag
+                Case optCFG3_1_0.Name
+                    Offset = &H1AS
+                    Bitfield = &HC0
+                    retValue = 0
+                    Call config.SetBit(Offset, Bitfield, retValue)
+                Case optCFG3_1_1.Name
+                    ' The names are reused. The call passes byte &H1A, mask &HC0 and value &H40.
+                    retValue = &H1AS
+                    Bitfield = &HC0
+                    Offset = &H40
+                    Call config.SetBit(retValue, Bitfield, Offset)
+                Case optCFG3_1_2.Name
+                    retValue = &H1AS
+                    Bitfield = &HC0
+                    Offset = &H80
+                    Call config.SetBit(retValue, Bitfield, Offset)
+            End Select
+        End If
+    End Sub
+
+    Private Sub txtDate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDate.TextChanged
+        If Not IsInitializing Then
+            config.BuildingDate = txtDate.Text
+        End If
+    End Sub
+
+    Private Sub txtDescription_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDescription.TextChanged
+        config.Description = txtDescription.Text
+    End Sub
+
+    Private Sub txtDeviceName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDeviceName.TextChanged
+        config.DeviceName = txtDeviceName.Text
+    End Sub
+
+    Private Sub txtUserName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtUserName.TextChanged
+        config.UserName = txtUserName.Text
+    End Sub
+End Class
