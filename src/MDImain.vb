@@ -503,10 +503,8 @@ No_Default_File:
 
         If filexist = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
 
-        FileName = CmDlgOpen.FileName()
-
         '讀取檔案
-        strsplit = File.ReadAllLines(FileName, System.Text.Encoding.UTF8)
+        strsplit = File.ReadAllLines(CmDlgOpen.FileName, System.Text.Encoding.UTF8)
 
 
         '判斷所讀取的檔案是否為組態設定檔
@@ -514,6 +512,7 @@ No_Default_File:
             MessageBox.Show("This File Is Not A Configuration Setup File", "Configuration Setup", MessageBoxButtons.OK)
             Exit Sub
         End If
+        FileName = CmDlgOpen.FileName()
 
         '讀取檔案中的表頭參數
         DeviceName = strsplit(1)

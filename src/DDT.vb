@@ -1,0 +1,3 @@
+Public Class DDT
+
+End Class

@@ -1,0 +1,116 @@
+''' <summary>
+''' The parameter table shared by every page, its defaults, the file and link settings, and the
+''' calls into kernel32 and the port-I/O driver.
+''' </summary>
+Public Module config
+
+    Public Enum TRANSMIT_MODE
+        KEYBOARD = 0
+        RS232 = 1
+    End Enum
+
+    '目前的參數, 上一次存檔的參數, 預設值
+    Public gintCfg(0 To 84) As Byte
+    Public gintCfg1(0 To 84) As Byte
+    Public Defaults(0 To 84) As Byte
+
+    Public loadflag As Integer
+    Public SaveFlag As Boolean
+    Public magFlag As Boolean
+    Public UploadFlag As Boolean
+    Public rnFlag As Boolean
+
+    '表頭參數
+    Public DeviceName As String
+    Public UserName As String
+    Public BuildingDate As String
+    Public Description As String
+    Public FileName As String
+
+    '傳輸參數
+    Public SettingsInfo As String
+    Public baud As String
+    Public cmdStr As String
+    Public port As Integer
+    Public TransmitMode As TRANSMIT_MODE
+
+    Public hMod As IntPtr
+
+    Public sCustomFactory As New StringBuilder
+    Public ShowText2 As New StringBuilder
+    Public sDranovan As New StringBuilder
+    Public sTest As New StringBuilder
+
+    Public Declare Function LoadLibrary Lib "kernel32" Alias "LoadLibraryA" (ByVal lpLibFileName As String) As IntPtr
+    Public Declare Function GetProcAddress Lib "kernel32" (ByVal hModule As IntPtr, ByVal lpProcName As String) As IntPtr
+    Public Declare Function FreeLibrary Lib "kernel32" (ByVal hLibModule As IntPtr) As Boolean
+    Public Declare Ansi Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringA" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
+
+    Public Delegate Function InitializeWinIoType() As Boolean
+    Public Delegate Function ShutdownWinIoType() As Boolean
+    Public Delegate Function IsInpOutDriverOpenType() As Boolean
+    Public Delegate Sub Out32Type(ByVal PortAddress As Short, ByVal Data As Short)
+
+    ''' <summary>
+    ''' Writes one byte to an I/O port through the driver's Out32; False when no driver is loaded.
+    ''' </summary>
+    Public Function SetPortVal(ByVal wPortAddr As Integer, ByVal dwPortVal As Integer, ByVal bSize As Byte) As Boolean
+        Dim procAddr As IntPtr
+        If hMod = IntPtr.Zero Then Return False
+        procAddr = GetProcAddress(hMod, "Out32")
+        If procAddr = IntPtr.Zero Then Return False
+        Dim Out32 As Out32Type = DirectCast(Marshal.GetDelegateForFunctionPointer(procAddr, GetType(Out32Type)), Out32Type)
+        Out32(CShort(wPortAddr), CShort(dwPortVal))
+        Return True
+    End Function
+
+    Public Function GetBit(ByVal offset As Integer, ByVal mask As Integer) As Byte
+        Return gintCfg(offset) And mask
+    End Function
+
+    Public Function GetDefaultBit(ByVal offset As Integer, ByVal mask As Integer) As Byte
+        Return Defaults(offset) And mask
+    End Function
+
+    ''' <summary>
+    ''' The value comes already shifted into the mask's bits; the other bits of the byte stay.
+    ''' </summary>
+    Public Sub SetBit(ByVal offset As Integer, ByVal mask As Integer, ByVal value As Integer)
+        gintCfg(offset) = (gintCfg(offset) And Not mask) Or (value And mask)
+    End Sub
+
+    '條碼解碼器原廠預設值 (&H00 - &H18)
+    Public Sub SetWandDefault()
+        Dim i As Integer
+        For i = &H0 To &H18
+            Defaults(i) = 0
+        Next i
+        Defaults(&H10) = &H8    '9600 baud, terminal type 0
+        Defaults(&H13) = &HFC   'one stop bit, parity None, 8 data bits, upper case
+        Defaults(&H14) = &H2    'terminator CR+LF
+    End Sub
+
+    '磁卡閱讀機原廠預設值 (&H19 - &H54)
+    Public Sub SetMCRDefault()
+        Dim i As Integer
+        For i = &H19 To &H54
+            Defaults(i) = 0
+        Next i
+    End Sub
+
+    Public Sub SetAllDefault()
+        Dim i As Integer
+        For i = &H0 To &H18
+            gintCfg(i) = Defaults(i)
+        Next i
+    End Sub
+
+    Public Sub SetAllDefault1()
+        Dim i As Integer
+        For i = &H19 To &H54
+            gintCfg(i) = Defaults(i)
+        Next i
+    End Sub
+
+End Module

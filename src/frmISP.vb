@@ -1,0 +1,3 @@
+Public Class frmISP
+
+End Class
