@@ -86,9 +86,11 @@ Public Module config
         For i = &H0 To &H18
             Defaults(i) = 0
         Next i
+        Defaults(&H0) = &H3F    'Code 39, UPC/EAN, Codabar, Interleaved 2 of 5, Code 128, Code 93
         Defaults(&H10) = &H8    '9600 baud, terminal type 0
         Defaults(&H13) = &HFC   'one stop bit, parity None, 8 data bits, upper case
         Defaults(&H14) = &H2    'terminator CR+LF
+        Defaults(&H15) = &H3    'beep on good read, middle tone
     End Sub
 
     '磁卡閱讀機原廠預設值 (&H19 - &H54)
@@ -97,6 +99,8 @@ Public Module config
         For i = &H19 To &H54
             Defaults(i) = 0
         Next i
+        Defaults(&H1B) = &H8    '9600 baud, terminator CR
+        Defaults(&H1C) = &H7    'tracks 1, 2 and 3; preamble and postamble (&H20-&H2F) empty
     End Sub
 
     Public Sub SetAllDefault()

@@ -75,4 +75,77 @@ Public Class PageTests
                    Assert.True(Main.mnuMagDefault.Enabled)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub BarCodeTypesEachOwnOneBitAndSetDefaultRestoresThem()
+        Ui.Run(Sub()
+                   gintCfg(&H0) = &H3F
+                   Main.mnuConfigBar_Click(Nothing, EventArgs.Empty)
+                   Dim p = Page(Of cfg5)()
+                   Assert.True(Main.mnuConfigBar.Checked)
+                   Assert.False(Main.mnuConfigDefault.Enabled)
+                   Assert.True(p.chkCode93.Checked)
+                   Ui.Click(p.chkUPCEAN)
+                   Assert.Equal(&H3D, gintCfg(&H0))
+                   Ui.Click(p.cmdDefault51)
+                   Assert.True(p.chkUPCEAN.Checked)
+                   Assert.Equal(&H3F, gintCfg(&H0))
+                   p.Close()
+                   Assert.True(Main.mnuConfigDefault.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BeeperToneWritesBitsOneToTwo()
+        Ui.Run(Sub()
+                   gintCfg(&H15) = &H1
+                   Main.mnuConfigMisc_Click(Nothing, EventArgs.Empty)
+                   Dim p = Page(Of cfg6)()
+                   Assert.True(p.optCfg62_0.Checked)
+                   Ui.Click(p.optCfg62_2)
+                   Assert.Equal(&H5, gintCfg(&H15))
+                   p.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MagneticBaudRateWritesBitsTwoToThreeAndKeepsTheTerminator()
+        Ui.Run(Sub()
+                   gintCfg(&H1B) = &H2
+                   Main.mnuMagComm_Click(Nothing, EventArgs.Empty)
+                   Dim p = Page(Of magcfg4)()
+                   Assert.True(Main.mnuMagComm.Checked)
+                   Assert.True(p.optCfg4_2_2.Checked)
+                   Ui.Click(p.optCfg4_1_3)
+                   Assert.Equal(&HE, gintCfg(&H1B))
+                   Ui.Click(p.cmdDefault41)
+                   Assert.Equal(Defaults(&H1B), gintCfg(&H1B))
+                   p.Close()
+                   Assert.True(Main.mnuMagDefault.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PreambleTypedOnThePageIsSavedAndSetstrDefaultRestoresIt()
+        Ui.Run(Sub()
+                   Dim cfgFile = TempFile("preamble.cfg")
+                   FileName = cfgFile
+                   SetAllDefault1()
+                   Main.mnuMagMisc_Click(Nothing, EventArgs.Empty)
+                   Dim p = Page(Of magcfg6)()
+                   p.txtPreamble.Text = "AB1"
+                   Main.mnuFileSave_Click(Nothing, EventArgs.Empty)
+                   Assert.Empty(Main.MdiChildren)
+                   Dim lines = File.ReadAllLines(cfgFile)
+                   Assert.Equal({"65", "66", "49", "0"}, lines.Skip(7 + &H20).Take(4).ToArray())
+
+                   Main.mnuMagMisc_Click(Nothing, EventArgs.Empty)
+                   p = Page(Of magcfg6)()
+                   Assert.Equal("AB1", p.txtPreamble.Text)
+                   p.SetstrDefault(0)
+                   Assert.Equal("", p.txtPreamble.Text)
+                   Assert.Equal(0, gintCfg(&H20))
+                   p.Close()
+               End Sub)
+    End Sub
 End Class
