@@ -102,8 +102,10 @@ Public Class frmReadMemory
             InputPos = 0
             ACK = False
             ' DataReceived never sets ACK, so this wait lasts until Timer2 fires after 3000 ms.
-            ' The outcome is then read from InputPos, where 0 means nothing arrived.
+            ' The outcome is then read from InputPos, where 0 means nothing arrived. Mono's
+            ' SerialPort raises no DataReceived, so the wait hands what arrives to it.
             Do While ACK = False
+                If SerialPort1.BytesToRead > 0 Then SerialPort1_DataReceived(SerialPort1, Nothing)
                 Application.DoEvents()
             Loop
             Timer2.Enabled = False
@@ -249,6 +251,7 @@ Public Class frmReadMemory
                 InputPos = 0
                 ACK = False
                 Do While ACK = False
+                    If SerialPort1.BytesToRead > 0 Then SerialPort1_DataReceived(SerialPort1, Nothing)
                     Application.DoEvents()
                 Loop
                 Timer2.Enabled = False
@@ -437,6 +440,12 @@ Public Class frmReadMemory
         Else
             optStopbits(1).Checked = True
         End If
+        ' The handlers run only for a button whose state changes; these calls take the port
+        ' settings of the buttons already checked.
+        OptPort_CheckedChanged(Nothing, Nothing)
+        optBaud_CheckedChanged(Nothing, Nothing)
+        optDatabits_CheckedChanged(Nothing, Nothing)
+        optStopbits_CheckedChanged(Nothing, Nothing)
         memFileName = ""
     End Sub
     Private Sub optBaud_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optBaud_0.CheckedChanged, optBaud_1.CheckedChanged, optBaud_2.CheckedChanged, optBaud_3.CheckedChanged, optBaud_4.CheckedChanged
@@ -504,6 +513,7 @@ Public Class frmReadMemory
                 Exit For
             End If
         Next Index
+        _port_name = "COM" & config.port
     End Sub
 
     Private Sub optStopbits_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optStopbits_0.CheckedChanged, optStopbits_1.CheckedChanged
@@ -517,6 +527,7 @@ Public Class frmReadMemory
         Else
             SettingsInfo = SettingsInfo.Substring(0, 4) + "2"
         End If
+        _stop_bit = CInt(Mid(SettingsInfo, 5, 1))
     End Sub
 
     Private Sub Text1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Text1.TextChanged

@@ -1,0 +1,86 @@
+''' <summary>Read Decoder Memory as MDIMain opens it, over RS232 to the decoder stand-in.</summary>
+Public Class DeviceTests
+
+    Private Shared Function OpenReadMemory(ByVal number As Integer) As frmReadMemory
+        TransmitMode = TRANSMIT_MODE.RS232
+        port = number
+        baud = "9600"
+        SettingsInfo = "N,8,1"
+        Main.mnuToolsRDM_Click(Nothing, EventArgs.Empty)
+        Return PageTests.Page(Of frmReadMemory)()
+    End Function
+
+    <Fact>
+    Public Sub ReadShowsEachRecordAcrossBlocks()
+        Using line As New SerialLine(1)
+            Dim records = {"FIRST RECORD", New String("x"c, 50), "LAST"}
+            File.WriteAllLines(line.Memory, records)
+            Ui.Run(Sub()
+                       Dim p = OpenReadMemory(1)
+                       Ui.Answer("OK", "OK")
+                       Ui.Click(p.CmdRead)
+                       Assert.Equal("Read Decoder Memory OK!", Ui.Messages(1))
+                       Assert.Equal(records, p.TxtMemory.Lines.Take(3).ToArray())
+                       Ui.Answer("No")
+                       p.Close()
+                   End Sub)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClearEmptiesTheDecoderMemory()
+        Using line As New SerialLine(1)
+            File.WriteAllLines(line.Memory, {"ONE", "TWO"})
+            Ui.Run(Sub()
+                       Dim p = OpenReadMemory(1)
+                       Ui.Answer("OK", "OK")
+                       Ui.Click(p.cmdClear)
+                       Assert.Equal("Clear Decoder Memory OK!", Ui.Messages(1))
+                       p.Close()
+                   End Sub)
+            Assert.Equal("", File.ReadAllText(line.Memory))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ABlockWithAWrongCheckByteFails()
+        Using line As New SerialLine(3, withDecoder:=False)
+            Dim device As New FileStream(line.Device, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1)
+            Dim reply As Integer
+            Dim decoder = Threading.Tasks.Task.Run(Sub()
+                                                       For i = 1 To 4
+                                                           device.ReadByte()
+                                                       Next
+                                                       Dim block(64) As Byte
+                                                       block(0) = 5
+                                                       block(64) = 1
+                                                       device.Write(block, 0, 65)
+                                                       device.Flush()
+                                                       reply = device.ReadByte()
+                                                   End Sub)
+            Ui.Run(Sub()
+                       Dim p = OpenReadMemory(3)
+                       Ui.Answer("OK", "OK")
+                       Ui.Click(p.CmdRead)
+                       Assert.Equal("Read Decoder Memory Failed!", Ui.Messages(1))
+                       p.Close()
+                   End Sub)
+            decoder.Wait(5000)
+            Assert.Equal(AscW("E"c), reply)
+            device.Dispose()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub APortWithNothingBehindItIsReported()
+        Ui.Run(Sub()
+                   Environment.CurrentDirectory = SerialLine.Folder
+                   File.Delete("COM2")
+                   Dim p = OpenReadMemory(2)
+                   Ui.Answer("OK", "OK")
+                   Ui.Click(p.CmdRead)
+                   Assert.Equal("COM2: not available.", Ui.Messages(1))
+                   p.Close()
+               End Sub)
+    End Sub
+End Class
