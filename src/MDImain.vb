@@ -394,29 +394,7 @@ No_Default_File:
 
 
 
-        Dim incswith As String
-        ' Each line starts with this fixed prefix, then 85 two-digit hex values, then "03", then a
-        ' two-digit hex checksum.
-        incswith = "020154"
-        ' The checksum starts from the last prefix byte and XORs in each value, so the "02", "01"
-        ' and trailing "03" are not part of it. For example, a first value of &H10 gives &H54 Xor
-        ' &H10 = &H44.
-        crctl = &H54
-        For x = 0 To 84
-            crctl = crctl Xor gintCfg(x)
-            ' Hex drops leading zeros, so a value of 10 gives "A" and is padded to "0A"; this
-            ' keeps every value exactly two characters wide.
-            If Len(Hex(gintCfg(x))) = 1 Then
-                incswith = incswith & "0"
-            End If
-            incswith = incswith & Hex(gintCfg(x))
-        Next
-
-        incswith = incswith & "03"
-        If Len(Hex(crctl)) = 1 Then
-            incswith = incswith & "0"
-        End If
-        incswith = incswith & Hex(crctl)
+        Dim incswith As String = CfgHexLine()
         FileSystem.PrintLine(1, incswith)
 
         FileSystem.FileClose(1)

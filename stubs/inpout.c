@@ -3,8 +3,12 @@
    the keyboard controller's data port; the decoder behind it answers a five-letter command as
    keystrokes typed into the X display with xdotool: "S" when done, and for a read ("MMMMM")
    the lines of its memory file after it; a clear ("NNNNN") also empties that file. The memory
-   file is the one the environment variable DECODER_MEMORY names. */
+   file is the one the environment variable DECODER_MEMORY names. The configuration frame comes
+   as its hex line ("020154", the 85 values, "03", the checksum): a good one is stored as 85
+   bytes in config.bin beside the memory file and answered "S". */
 #include <spawn.h>
+#include <stdio.h>
+#include <stdlib.h>
 #include <string.h>
 #include <sys/wait.h>
 
@@ -21,6 +25,45 @@ static void answer(const char *script)
     if (posix_spawnp(&reply, "sh", NULL, NULL, argv, environ) != 0) reply = 0;
 }
 
+static char frame[181];
+static int framelen;
+
+static void take_frame(char c)
+{
+    char path[4096];
+    const char *memory = getenv("DECODER_MEMORY"), *slash;
+    unsigned char table[85];
+    unsigned int v, check = 0x54;
+    int i, ok;
+    FILE *f;
+    frame[framelen++] = c;
+    if (strncmp(frame, "020154", framelen < 6 ? framelen : 6) != 0) {
+        framelen = 0;
+        if (c == '0') frame[framelen++] = c;
+        return;
+    }
+    if (framelen < 180) return;
+    framelen = 0;
+    for (i = 0; i < 85; i++) {
+        sscanf(frame + 6 + 2 * i, "%2x", &v);
+        table[i] = (unsigned char)v;
+        check ^= v;
+    }
+    sscanf(frame + 176, "%2x", &v);
+    ok = v == 3;
+    sscanf(frame + 178, "%2x", &v);
+    ok = ok && v == check;
+    if (ok && memory) {
+        slash = strrchr(memory, '/');
+        snprintf(path, sizeof path, "%.*sconfig.bin", slash ? (int)(slash - memory + 1) : 0, memory);
+        if ((f = fopen(path, "wb"))) {
+            fwrite(table, 1, sizeof table, f);
+            fclose(f);
+        }
+    }
+    answer(ok ? "xdotool type S" : "xdotool type E");
+}
+
 int IsInpOutDriverOpen(void)
 {
     return 1;
@@ -29,6 +72,7 @@ int IsInpOutDriverOpen(void)
 void Out32(short port, short data)
 {
     if (port != 0x60) return;
+    take_frame((char)data);
     memmove(last, last + 1, 4);
     last[4] = (char)data;
     if (strcmp(last, "NNNNN") == 0)

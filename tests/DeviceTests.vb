@@ -83,4 +83,46 @@ Public Class DeviceTests
                    p.Close()
                End Sub)
     End Sub
+
+    Private Shared Function OpenTransmit(ByVal number As Integer) As frmTransmit
+        TransmitMode = TRANSMIT_MODE.RS232
+        port = number
+        baud = "9600"
+        SettingsInfo = "N,8,1"
+        Main.mnuConfigTransmit_Click(Nothing, EventArgs.Empty)
+        Return PageTests.Page(Of frmTransmit)()
+    End Function
+
+    <Fact>
+    Public Sub TransmitDeliversTheEditedTableToTheDecoder()
+        Using line As New SerialLine(1)
+            Dim received = Path.Combine(SerialLine.Folder, "config.bin")
+            File.Delete(received)
+            Ui.Run(Sub()
+                       gintCfg(&H0) = &H3F
+                       Main.mnuConfigBar_Click(Nothing, EventArgs.Empty)
+                       Ui.Click(PageTests.Page(Of cfg5)().chkCode128)
+                       Dim p = OpenTransmit(1)
+                       Ui.Answer("OK")
+                       Ui.Click(p.cmdTransmit)
+                       Assert.Equal("Transmit OK!", Ui.Messages.Single())
+                       p.Close()
+                   End Sub)
+            Assert.Equal(&H2F, gintCfg(&H0))
+            Assert.Equal(gintCfg, File.ReadAllBytes(received))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TransmitWithNoDecoderBehindThePortTimesOut()
+        Using line As New SerialLine(4, withDecoder:=False)
+            Ui.Run(Sub()
+                       Dim p = OpenTransmit(4)
+                       Ui.Answer("OK")
+                       Ui.Click(p.cmdTransmit)
+                       Assert.Equal("Time Out Error!", Ui.Messages.Single())
+                       p.Close()
+                   End Sub)
+        End Using
+    End Sub
 End Class
