@@ -14,17 +14,7 @@ Public Class DDT
         TxtTest.Text = ""
         TxtTest.Focus()
         If TransmitMode <> TRANSMIT_MODE.RS232 Then Exit Sub
-        SerialPort1.PortName = "COM" & port
-        SerialPort1.BaudRate = CInt(baud)
-        SerialPort1.DataBits = CInt(Mid(SettingsInfo, 3, 1))
-        SerialPort1.StopBits = CInt(Mid(SettingsInfo, 5, 1))
-        SerialPort1.Parity = IO.Ports.Parity.None
-        Try
-            SerialPort1.Open()
-        Catch ex As Exception
-            MessageBox.Show("COM" & port.ToString() & ": not available.")
-            Exit Sub
-        End Try
+        If Not OpenPort(SerialPort1) Then Exit Sub
         Timer1.Enabled = True
     End Sub
 

@@ -97,6 +97,25 @@ Public Module config
         Return incswith
     End Function
 
+    ''' <summary>
+    ''' Opens "COM" &amp; port with the baud rate, data bits and stop bits in config (parity None);
+    ''' a port that can't be opened is reported as Read Decoder Memory reports it.
+    ''' </summary>
+    Public Function OpenPort(ByVal serial As IO.Ports.SerialPort) As Boolean
+        serial.PortName = "COM" & port
+        serial.BaudRate = CInt(baud)
+        serial.DataBits = CInt(Mid(SettingsInfo, 3, 1))
+        serial.StopBits = CInt(Mid(SettingsInfo, 5, 1))
+        serial.Parity = IO.Ports.Parity.None
+        Try
+            serial.Open()
+        Catch ex As Exception
+            MessageBox.Show("COM" & port.ToString() & ": not available.")
+            Return False
+        End Try
+        Return True
+    End Function
+
     Public Function GetBit(ByVal offset As Integer, ByVal mask As Integer) As Byte
         Return gintCfg(offset) And mask
     End Function

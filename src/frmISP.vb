@@ -14,17 +14,7 @@ Public Class frmISP
         Dim TempByte() As Byte = {&H2, &H84, &H3, &H85}
         Dim image() As Byte = IO.File.ReadAllBytes(txtFile.Text)
         Dim limit As Date
-        SerialPort1.PortName = "COM" & port
-        SerialPort1.BaudRate = CInt(baud)
-        SerialPort1.DataBits = CInt(Mid(SettingsInfo, 3, 1))
-        SerialPort1.StopBits = CInt(Mid(SettingsInfo, 5, 1))
-        SerialPort1.Parity = IO.Ports.Parity.None
-        Try
-            SerialPort1.Open()
-        Catch ex As Exception
-            MessageBox.Show("COM" & port.ToString() & ": not available.")
-            Exit Sub
-        End Try
+        If Not OpenPort(SerialPort1) Then Exit Sub
         cmdProgram.Enabled = False
         SerialPort1.Write(TempByte, 0, TempByte.Length)
         SerialPort1.Write(image, 0, image.Length)

@@ -81,18 +81,10 @@ Public Class frmTransmit
             For i = 0 To frame.Length - 1
                 frame(i) = Convert.ToByte(line.Substring(i * 2, 2), 16)
             Next i
-            SerialPort1.PortName = "COM" & port
-            SerialPort1.BaudRate = CInt(baud)
-            SerialPort1.DataBits = CInt(Mid(SettingsInfo, 3, 1))
-            SerialPort1.StopBits = CInt(Mid(SettingsInfo, 5, 1))
-            SerialPort1.Parity = IO.Ports.Parity.None
-            Try
-                SerialPort1.Open()
-            Catch ex As Exception
-                MessageBox.Show("COM" & port.ToString() & ": not available.")
+            If Not OpenPort(SerialPort1) Then
                 cmdTransmit.Enabled = True
                 Exit Sub
-            End Try
+            End If
             SerialPort1.Write(frame, 0, frame.Length)
             If WaitFor(Function() SerialPort1.BytesToRead > 0) Then reply = SerialPort1.ReadByte()
             SerialPort1.Close()

@@ -1,11 +1,15 @@
 ''' <summary>Read Decoder Memory as MDIMain opens it, over RS232 to the decoder stand-in.</summary>
 Public Class DeviceTests
 
-    Private Shared Function OpenReadMemory(ByVal number As Integer) As frmReadMemory
+    Friend Shared Sub UseRs232(ByVal number As Integer)
         TransmitMode = TRANSMIT_MODE.RS232
         port = number
         baud = "9600"
         SettingsInfo = "N,8,1"
+    End Sub
+
+    Private Shared Function OpenReadMemory(ByVal number As Integer) As frmReadMemory
+        UseRs232(number)
         Main.mnuToolsRDM_Click(Nothing, EventArgs.Empty)
         Return PageTests.Page(Of frmReadMemory)()
     End Function
@@ -85,10 +89,7 @@ Public Class DeviceTests
     End Sub
 
     Private Shared Function OpenTransmit(ByVal number As Integer) As frmTransmit
-        TransmitMode = TRANSMIT_MODE.RS232
-        port = number
-        baud = "9600"
-        SettingsInfo = "N,8,1"
+        UseRs232(number)
         Main.mnuConfigTransmit_Click(Nothing, EventArgs.Empty)
         Return PageTests.Page(Of frmTransmit)()
     End Function

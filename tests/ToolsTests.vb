@@ -5,10 +5,7 @@ Public Class ToolsTests
     Public Sub KeyboardAndRs232TestShowsWhatTheReaderSends()
         Using line As New SerialLine(1)
             Ui.Run(Sub()
-                       TransmitMode = TRANSMIT_MODE.RS232
-                       port = 1
-                       baud = "9600"
-                       SettingsInfo = "N,8,1"
+                       DeviceTests.UseRs232(1)
                        Dim dialog = KS64Util.My.MyProject.Forms.DDT
                        Dim shown As String = Nothing
                        Dim ticks = 0
@@ -39,7 +36,7 @@ Public Class ToolsTests
             Dim received = Path.Combine(SerialLine.Folder, "firmware.bin")
             File.Delete(received)
             Ui.Run(Sub()
-                       port = 1
+                       DeviceTests.UseRs232(1)
                        Main.mnuToolsISP_Click(Nothing, EventArgs.Empty)
                        Dim p = PageTests.Page(Of frmISP)()
                        Ui.Answer(firmware)
