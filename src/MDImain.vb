@@ -242,15 +242,15 @@ No_Default_File:
         sCustomFactory.Append(CustomName)
         If CustomName.ToString() = "0" Then
             Me.BackgroundImageLayout = ImageLayout.None
-            Me.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "\customer.bmp")
+            Me.BackgroundImage = Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "customer.bmp"))
         Else
             If CustomName.ToString() = "1" Then
                 Me.BackgroundImageLayout = ImageLayout.None
-                Me.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "\factory.bmp")
+                Me.BackgroundImage = Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "factory.bmp"))
             End If
             If CustomName.ToString() = "2" Then
                 Me.BackgroundImageLayout = ImageLayout.None
-                Me.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "\nologo.bmp")
+                Me.BackgroundImage = Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "nologo.bmp"))
             End If
         End If
         ShowText2.Append("0")
