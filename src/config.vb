@@ -116,6 +116,16 @@ Public Module config
         Return True
     End Function
 
+    ''' <summary>Waits up to 3 s for done, as the decoder's reply time-out.</summary>
+    Public Function WaitFor(ByVal done As Func(Of Boolean)) As Boolean
+        Dim limit As Date = Now.AddSeconds(3)
+        Do Until done()
+            If Now > limit Then Return False
+            Application.DoEvents()
+        Loop
+        Return True
+    End Function
+
     Public Function GetBit(ByVal offset As Integer, ByVal mask As Integer) As Byte
         Return gintCfg(offset) And mask
     End Function

@@ -13,17 +13,12 @@ Public Class frmISP
     Private Sub cmdProgram_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdProgram.Click
         Dim TempByte() As Byte = {&H2, &H84, &H3, &H85}
         Dim image() As Byte = IO.File.ReadAllBytes(txtFile.Text)
-        Dim limit As Date
         If Not OpenPort(SerialPort1) Then Exit Sub
         cmdProgram.Enabled = False
         SerialPort1.Write(TempByte, 0, TempByte.Length)
         SerialPort1.Write(image, 0, image.Length)
         ' The decoder answers once the data has paused for half a second.
-        limit = Now.AddSeconds(3)
-        Do While SerialPort1.BytesToRead = 0 And Now < limit
-            Application.DoEvents()
-        Loop
-        If SerialPort1.BytesToRead = 0 Then
+        If Not WaitFor(Function() SerialPort1.BytesToRead > 0) Then
             MessageBox.Show("Time Out Error!", "ISP Message", MessageBoxButtons.OK)
         ElseIf SerialPort1.ReadByte() = &H7 Then
             MessageBox.Show("ISP OK!", "ISP Message", MessageBoxButtons.OK)

@@ -57,16 +57,6 @@ Public Class frmTransmit
         SettingsInfo = "N," & If(optDatabits_0.Checked, "7", "8") & "," & If(optStopbits_0.Checked, "1", "2")
     End Sub
 
-    ''' <summary>Waits up to 3 s for done, as the decoder's reply time-out.</summary>
-    Private Function WaitFor(ByVal done As Func(Of Boolean)) As Boolean
-        Dim limit As Date = Now.AddSeconds(3)
-        Do Until done()
-            If Now > limit Then Return False
-            Application.DoEvents()
-        Loop
-        Return True
-    End Function
-
     ''' <summary>
     ''' RS232: the frame as bytes, and the decoder's reply byte (&amp;H7 done). Keyboard: the hex
     ''' line written character by character to port &amp;H60, and the decoder's typed "S".
