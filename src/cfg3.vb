@@ -2,6 +2,17 @@ Public Class cfg3
 
     Private mintCurTab As Short
     Private mintCurFrame As Short
+    ''' <summary>
+    ''' This stays True until InitializeComponent finishes, so the designer's placeholder texts
+    ''' are not written to config.
+    ''' </summary>
+    Dim IsInitializing As Boolean = True
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Public Sub New()
+        InitializeComponent()
+        IsInitializing = False
+    End Sub
 
     ''' <summary>
     ''' The index is the interface option number and the value that option writes to field 3 of
@@ -160,20 +171,20 @@ Public Class cfg3
     ''' Copies on every keystroke, so the shared value always matches the box.
     ''' </summary>
     Private Sub txtDate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDate.TextChanged
-        BuildingDate = txtDate.Text
+        If Not IsInitializing Then BuildingDate = txtDate.Text
 
     End Sub
 
     Private Sub txtDescription_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDescription.TextChanged
-        Description = txtDescription.Text
+        If Not IsInitializing Then Description = txtDescription.Text
     End Sub
 
 
     Private Sub txtUserName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtUserName.TextChanged
-        UserName = txtUserName.Text
+        If Not IsInitializing Then UserName = txtUserName.Text
     End Sub
 
     Private Sub txtDeviceName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDeviceName.TextChanged
-        DeviceName = txtDeviceName.Text
+        If Not IsInitializing Then DeviceName = txtDeviceName.Text
     End Sub
 End Class

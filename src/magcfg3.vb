@@ -1,7 +1,7 @@
 Public Class magcfg3
     ''' <summary>
     ''' This stays True until InitializeComponent finishes, so the designer's default radio choice
-    ''' is not written to config.
+    ''' and placeholder texts are not written to config.
     ''' </summary>
     Dim IsInitializing As Boolean = True
     Dim optCFG3_1(0 To 3) As RadioButton
@@ -144,14 +144,14 @@ Public Class magcfg3
     End Sub
 
     Private Sub txtDescription_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDescription.TextChanged
-        config.Description = txtDescription.Text
+        If Not IsInitializing Then config.Description = txtDescription.Text
     End Sub
 
     Private Sub txtDeviceName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDeviceName.TextChanged
-        config.DeviceName = txtDeviceName.Text
+        If Not IsInitializing Then config.DeviceName = txtDeviceName.Text
     End Sub
 
     Private Sub txtUserName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtUserName.TextChanged
-        config.UserName = txtUserName.Text
+        If Not IsInitializing Then config.UserName = txtUserName.Text
     End Sub
 End Class

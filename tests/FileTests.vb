@@ -125,6 +125,23 @@ Public Class FileTests
     End Sub
 
     <Fact>
+    Public Sub InterfacePagesShowTheOpenedHeaderWithoutReplacingIt()
+        Ui.Run(Sub()
+                   Dim cfgFile = TempFile("header.cfg")
+                   Dim header = {"Scanner A", "Alice", "2026-12-01", "Front desk unit"}
+                   File.WriteAllLines(cfgFile, {"adan"}.Concat(header).Concat(Enumerable.Repeat("0", 87)))
+                   Array.Copy(gintCfg, gintCfg1, 85)
+                   Ui.Answer(cfgFile)
+                   Main.mnuFileOpen_Click(Nothing, EventArgs.Empty)
+                   Main.mnuConfigInterface_Click(Nothing, EventArgs.Empty)
+                   Assert.Equal(header(0), PageTests.Page(Of cfg3)().txtDeviceName.Text)
+                   Main.mnuMagInterface_Click(Nothing, EventArgs.Empty)
+                   PageTests.Page(Of magcfg3)().Close()
+                   Assert.Equal(header, {DeviceName, UserName, BuildingDate, Description})
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub EachSetAllDefaultTouchesOnlyItsReader()
         Ui.Run(Sub()
                    Fill(&HAA)
