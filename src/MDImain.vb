@@ -416,6 +416,9 @@ No_Default_File:
         If ans = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
         If ans = System.Windows.Forms.DialogResult.Yes Then Call mnuFileSave_Click(mnuFileSave, New System.EventArgs())
 
+        '將目前的子視窗關閉
+        CloseActiveChildForm()
+
         '設定組態參數為預設值
         SetAllDefault()
         Call SetAllDefault1()

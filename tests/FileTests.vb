@@ -125,6 +125,23 @@ Public Class FileTests
     End Sub
 
     <Fact>
+    Public Sub NewClosesTheOpenPageSoItsOldPreambleIsNotSaved()
+        Ui.Run(Sub()
+                   Dim cfgFile = TempFile("new.cfg")
+                   SetAllDefault1()
+                   Array.Copy(gintCfg, gintCfg1, 85)
+                   Main.mnuMagMisc_Click(Nothing, EventArgs.Empty)
+                   PageTests.Page(Of magcfg6)().txtPreamble.Text = "OLD"
+                   Main.mnuFileNew_Click(Nothing, EventArgs.Empty)
+                   Assert.Empty(Main.MdiChildren)
+                   Ui.Answer(cfgFile)
+                   Main.mnuFileSaveAs_Click(Nothing, EventArgs.Empty)
+                   Dim saved = File.ReadAllLines(cfgFile).Skip(7 + &H20).Take(16)
+                   Assert.Equal(Defaults.Skip(&H20).Take(16).Select(Function(b) b.ToString()), saved)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub InterfacePagesShowTheOpenedHeaderWithoutReplacingIt()
         Ui.Run(Sub()
                    Dim cfgFile = TempFile("header.cfg")
