@@ -78,8 +78,7 @@ Public Class DeviceTests
     <Fact>
     Public Sub APortWithNothingBehindItIsReported()
         Ui.Run(Sub()
-                   Environment.CurrentDirectory = SerialLine.Folder
-                   File.Delete("COM2")
+                   Environment.CurrentDirectory = Path.GetDirectoryName(TempFile("COM2"))
                    Dim p = OpenReadMemory(2)
                    Ui.Answer("OK", "OK")
                    Ui.Click(p.CmdRead)
