@@ -67,9 +67,8 @@ Friend Module Ui
     End Sub
 
     Public Function TempFile(ByVal name As String) As String
-        Dim dir = Path.Combine(Path.GetTempPath(), "ks64tests")
-        Directory.CreateDirectory(dir)
-        Dim p = Path.Combine(dir, name)
+        Directory.CreateDirectory(SerialLine.Folder)
+        Dim p = Path.Combine(SerialLine.Folder, name)
         File.Delete(p)
         Return p
     End Function
