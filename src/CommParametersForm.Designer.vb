@@ -660,7 +660,7 @@ Partial Class CommParametersForm
 		Me.optCfg42A_0.Size = New System.Drawing.Size(80, 16)
 		Me.optCfg42A_0.TabIndex = 0
 		Me.optCfg42A_0.TabStop = True
-		Me.optCfg42A_0.Text = "IBM PC/XT"
+		Me.optCfg42A_0.Text = "IBM PC/AT"
 		Me.optCfg42A_0.UseVisualStyleBackColor = True
 		'
 		'TabPage3

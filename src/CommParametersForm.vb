@@ -69,9 +69,9 @@ Public Class CommParametersForm
             Case 2
                 optCfg41D_2.Checked = True
             Case 3
-                optCfg41D_2.Checked = True
-            Case 4
                 optCfg41D_3.Checked = True
+            Case 4
+                optCfg41D_4.Checked = True
             Case Else
                 Throw New System.Exception("The index is out of range for parity setting")
         End Select

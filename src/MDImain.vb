@@ -46,7 +46,7 @@ Public Class MDIMain
                 If (res) Then
                     Exit Do
                 End If
-                Dim ShutdownWinIo As ShutdownWinIoType = DirectCast(Marshal.GetDelegateForFunctionPointer(procAddr, GetType(ShutdownWinIoType)), ShutdownWinIoType)
+                Dim ShutdownWinIo As ShutdownWinIoType = DirectCast(Marshal.GetDelegateForFunctionPointer(GetProcAddress(hMod, "ShutdownWinIo"), GetType(ShutdownWinIoType)), ShutdownWinIoType)
                 ShutdownWinIo()
                 cou = cou + 1
             Loop While cou < 10
@@ -57,6 +57,7 @@ Public Class MDIMain
             End If
             Return True
         End If
+        FreeLibrary(hMod)
         Return False
     End Function
     Private Sub ReleaseWinIo()
@@ -149,6 +150,11 @@ Public Class MDIMain
         ' Saving copies gintCfg into gintCfg1, so the change check above finds no difference on
         ' the next close, open or new.
         If slt = vbYes Then Call mnuFileSave_Click(mnuFileSave, New System.EventArgs())
+        ' A save that was cancelled or failed keeps the window open.
+        If slt = vbYes AndAlso Not gintCfg.SequenceEqual(gintCfg1) Then
+            e.Cancel = True
+            Exit Sub
+        End If
         ' hMod is the handle loaded by InitIODriver during Load; it is freed here on every close
         ' that is not cancelled.
         ReleaseWinIo()
@@ -196,7 +202,7 @@ Public Class MDIMain
 
         '讀取 defaults 檔案, 設定 defaults.
         Try
-            FileSystem.FileOpen(1, "defaults", OpenMode.Input)
+            FileSystem.FileOpen(1, My.Application.Info.DirectoryPath & "\defaults", OpenMode.Input)
         Catch ex As Exception
             SetWandDefault()
             SetMCRDefault()
@@ -213,12 +219,15 @@ Public Class MDIMain
             ' A "defaults" file must start with "S64_Defaults" followed by 85 values; any other
             ' first line falls back to the built-in wand and card reader defaults.
             For i = 0 To 84
-                FileSystem.Input(1, Defaults(i))
-                If Err.Number Then
-                    SetWandDefault()
-                    SetMCRDefault()
-                    Exit For
-                End If
+                Try
+                    FileSystem.Input(1, Defaults(i))
+                Catch ex As Exception
+                    If Err.Number Then
+                        SetWandDefault()
+                        SetMCRDefault()
+                        Exit For
+                    End If
+                End Try
             Next i
         End If
 
@@ -389,6 +398,10 @@ No_Default_File:
         'to put the string in HEX file
 
         FileSystem.FileOpen(1, snameh, OpenMode.Output)
+        If Err.Number <> 0 Then
+            MessageBox.Show(Err.Description, "Configuration Setup", MessageBoxButtons.OK)
+            Exit Sub
+        End If
 
         '產生hex檔
 
@@ -415,6 +428,7 @@ No_Default_File:
 
         If ans = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
         If ans = System.Windows.Forms.DialogResult.Yes Then Call mnuFileSave_Click(mnuFileSave, New System.EventArgs())
+        If ans = System.Windows.Forms.DialogResult.Yes AndAlso Not gintCfg.SequenceEqual(gintCfg1) Then Exit Sub
 
         '將目前的子視窗關閉
         CloseActiveChildForm()
@@ -469,6 +483,7 @@ No_Default_File:
 
         If ans = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
         If ans = System.Windows.Forms.DialogResult.Yes Then Call mnuFileSave_Click(mnuFileSave, New System.EventArgs())
+        If ans = System.Windows.Forms.DialogResult.Yes AndAlso Not gintCfg.SequenceEqual(gintCfg1) Then Exit Sub
 
         '將目前的子視窗關閉
         CloseActiveChildForm()
@@ -489,7 +504,8 @@ No_Default_File:
 
 
         '判斷所讀取的檔案是否為組態設定檔
-        If strsplit(0) <> "adan" Then
+        ' A file that is shorter than 92 lines or holds a table value outside 0-255 is refused too.
+        If strsplit.Length < 92 OrElse strsplit(0) <> "adan" OrElse Not strsplit.Skip(7).Take(85).All(Function(v) Byte.TryParse(v, 0)) Then
             MessageBox.Show("This File Is Not A Configuration Setup File", "Configuration Setup", MessageBoxButtons.OK)
             Exit Sub
         End If
@@ -507,8 +523,6 @@ No_Default_File:
 
         '設定組態參數
         For x = 0 To 84
-            ' CByte accepts only 0-255; a larger or non-numeric line raises an exception, and a
-            ' file shorter than 92 lines fails on the index.
             gintCfg(x) = CByte(strsplit(x + 7))
             ' Loading sets both arrays to the same values, so a freshly opened file counts as
             ' unchanged.
@@ -546,6 +560,11 @@ No_Default_File:
 
         '將組態參數存入指定的檔案中
         My.Computer.FileSystem.WriteAllText(FileName, titlestr & vbCrLf, False)
+        ' A file that can't be written is reported and not marked as saved.
+        If Err.Number <> 0 Then
+            MessageBox.Show(Err.Description, "Configuration Setup", MessageBoxButtons.OK)
+            Exit Sub
+        End If
 
         '將表頭參數存入指定的檔案中
         My.Computer.FileSystem.WriteAllText(FileName, DeviceName & vbCrLf, True)
@@ -573,6 +592,7 @@ No_Default_File:
         titlestr = "adan"
 
         CmDlgSave.FileName = FileName
+        CmDlgSave.Filter = "Config Setup Files(*.cfg)|*.cfg"
         CmDlgSave.CheckPathExists = True
         CmDlgSave.OverwritePrompt = True
         ans = CmDlgSave.ShowDialog()
@@ -615,17 +635,17 @@ No_Default_File:
 
     Public Sub mnuHelpContents_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuHelpContents.Click
         Dim x As Integer
-        Dim StuModel As New StringBuilder(1)
+        Dim StuModel As New StringBuilder(256)
         Dim StuVstr As Short = GetPrivateProfileString("usermode", "mode", "", StuModel, 256, My.Application.Info.DirectoryPath & "\user.ini")
         Dim command As String
         ' The help file follows the usermode key: "0" gives KS64C.chm, "1" gives KS64F.chm, and
         ' anything else, including a missing key, gives KS64N.chm.
         If StuModel.ToString = "0" Then
-            command = "hh " & My.Application.Info.DirectoryPath & "\KS64C.chm"
+            command = "hh """ & My.Application.Info.DirectoryPath & "\KS64C.chm"""
         ElseIf StuModel.ToString = "1" Then
-            command = "hh " & My.Application.Info.DirectoryPath & "\KS64F.chm"
+            command = "hh """ & My.Application.Info.DirectoryPath & "\KS64F.chm"""
         Else
-            command = "hh " & My.Application.Info.DirectoryPath & "\KS64N.chm"
+            command = "hh """ & My.Application.Info.DirectoryPath & "\KS64N.chm"""
         End If
 
         x = Shell(command, AppWinStyle.MaximizedFocus)

@@ -37,7 +37,7 @@ Public Module config
     Public hMod As IntPtr
 
     Public sCustomFactory As New StringBuilder
-    Public ShowText2 As New StringBuilder
+    Public ShowText2 As New StringBuilder(256)
     Public sDranovan As New StringBuilder
     Public sTest As New StringBuilder
 

@@ -42,6 +42,16 @@ Public Class FileTests
                        Assert.Equal(gintCfg(i), gintCfg1(i))
                    Next
                    Assert.Equal("Configuration Setup: " & cfgFile, Main.Text)
+
+                   File.Delete(cfgFile)
+                   Directory.CreateDirectory(cfgFile)
+                   gintCfg(5) = 0
+                   Ui.Answer("Yes", "OK")
+                   Main.mnuFileNew_Click(Nothing, EventArgs.Empty)
+                   Directory.Delete(cfgFile)
+                   Assert.Equal(3, Ui.Messages.Count)
+                   Assert.NotEqual(gintCfg1(5), gintCfg(5))
+                   Assert.Equal(cfgFile, FileName)
                End Sub)
     End Sub
 
@@ -74,6 +84,11 @@ Public Class FileTests
                    Main.mnuFileHex_Click(Nothing, EventArgs.Empty)
                    Dim expected = "020154" & "100A" & String.Concat(Enumerable.Repeat("00", 83)) & "03" & "4E"
                    Assert.Equal(expected, File.ReadAllLines(hexFile).Single())
+
+                   Dim cfgFile = TempFile("after-hex.cfg")
+                   Ui.Answer(Path.ChangeExtension(cfgFile, Nothing))
+                   Main.mnuFileSaveAs_Click(Nothing, EventArgs.Empty)
+                   Assert.Equal(cfgFile, FileName)
                End Sub)
     End Sub
 

@@ -48,6 +48,8 @@ Public Class PageTests
                    Assert.Equal(&HB, gintCfg(&H10))
                    Ui.Click(p.cmdDefault43)
                    Assert.True(p.optCfg43A_2.Checked)
+                   Dim terminals = {p.optCfg42A_0, p.optCfg42A_1, p.optCfg42A_2, p.optCfg42A_3}
+                   Assert.Equal(4, terminals.Select(Function(o) o.Text).Distinct().Count())
                    p.Close()
                End Sub)
     End Sub

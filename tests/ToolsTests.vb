@@ -72,6 +72,8 @@ Public Class ToolsTests
         Try
             File.WriteAllText(Path.Combine(folder, "user.ini"), "[usermode]" & vbLf & "mode=1" & vbLf)
             Assert.EndsWith("KS64F.chm", help())
+            File.WriteAllText(Path.Combine(folder, "user.ini"), "[usermode]" & vbLf & "mode=12" & vbLf)
+            Assert.EndsWith("KS64N.chm", help())
             File.Delete(Path.Combine(folder, "user.ini"))
             Assert.EndsWith("KS64N.chm", help())
         Finally
