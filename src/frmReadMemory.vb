@@ -11,11 +11,12 @@ Imports System.IO.Ports
 Public Class frmReadMemory
     ''' <summary>
     ''' Receive buffer for RS232 reads: Memory(0) to Memory(MemoryEnd - 1) hold bytes not yet
-    ''' decoded, starting with a record length.
+    ''' decoded, starting with a record length. It holds a whole record of up to 255 bytes and one
+    ''' more block.
     ''' </summary>
-    Dim Memory(250) As Byte
+    Dim Memory(318) As Byte
     Dim InputPos As Byte
-    Dim MemoryEnd As Byte
+    Dim MemoryEnd As Integer
     Dim timeID As Integer
     Dim keyID As Integer
     Dim ACK As Boolean
@@ -78,7 +79,13 @@ Public Class frmReadMemory
             SerialPort1.StopBits = _stop_bit
             SerialPort1.Parity = _parity
 
-            SerialPort1.Open()
+            Try
+                SerialPort1.Open()
+            Catch ex As Exception
+                MessageBox.Show("COM" & port.ToString() & ": not available.")
+                SerialPort1.Close()
+                Exit Sub
+            End Try
 
             ' False makes DataReceived judge a single reply byte instead of decoding memory
             ' blocks.
@@ -356,6 +363,11 @@ Public Class frmReadMemory
             Exit Sub
         End If
         FileOpen(2, memFileName, OpenMode.Output)
+        If Err.Number <> 0 Then
+            MessageBox.Show(Err.Description, "Memory Data Read", MessageBoxButtons.OK)
+            Exit Sub
+        End If
+        oldStr = TxtMemory.Text
         PrintLine(2, TxtMemory.Text)
         FileClose(2)
     End Sub
@@ -370,6 +382,10 @@ Public Class frmReadMemory
         If CmDlg1Save.ShowDialog() = DialogResult.Cancel Then Exit Sub
         memFileName = CmDlg1Save.FileName
         FileOpen(2, memFileName, OpenMode.Output)
+        If Err.Number <> 0 Then
+            MessageBox.Show(Err.Description, "Memory Data Read", MessageBoxButtons.OK)
+            Exit Sub
+        End If
         oldStr = TxtMemory.Text
         PrintLine(2, oldStr)
         FileClose(2)
@@ -377,8 +393,8 @@ Public Class frmReadMemory
 
     Private Sub frmReadMemory_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim Response As DialogResult
-        ' oldStr holds the text last written by Save As. When the text is unchanged, Response
-        ' stays None and the form closes without asking.
+        ' oldStr holds the text last written by Save or Save As. When the text is unchanged,
+        ' Response stays None and the form closes without asking.
         If (oldStr <> TxtMemory.Text) Then
             Response = MessageBox.Show("Memory Data had been changed,do you want to save your file?", "Memory Data Read", MessageBoxButtons.YesNoCancel)
         End If
@@ -388,6 +404,11 @@ Public Class frmReadMemory
         End If
         If Response = DialogResult.Yes Then
             cmdSave_Click(Nothing, Nothing)
+            ' A save that was cancelled or failed keeps the form open.
+            If oldStr <> TxtMemory.Text Then
+                e.Cancel = True
+                Exit Sub
+            End If
         End If
         config.loadflag = 0
 
@@ -580,6 +601,14 @@ Public Class frmReadMemory
 
     Private Sub SerialPort1_DataReceived(ByVal sender As System.Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
         Dim TempStr As String, CheckSum As Byte, I As Integer, TempByte() As Byte, ByteLen As Integer
+        ' The port raises this event off the UI thread; the text box and the status fields belong
+        ' to that thread.
+        If InvokeRequired Then
+            BeginInvoke(New SerialDataReceivedEventHandler(AddressOf SerialPort1_DataReceived), sender, e)
+            Exit Sub
+        End If
+        ' A block may arrive in several pieces; it is taken once all 65 bytes are there.
+        If SerialPort1.BytesToRead = 0 OrElse (UploadFlag AndAlso SerialPort1.BytesToRead < 65) Then Exit Sub
         ByteLen = SerialPort1.BytesToRead - 1
         ReDim TempByte(ByteLen)
         SerialPort1.Read(TempByte, 0, TempByte.Length)
@@ -594,8 +623,7 @@ Public Class frmReadMemory
                 InputPos = 2
                 Exit Sub
             End If
-            ' Blocks are appended after any partial record left from the previous block. The bytes
-            ' kept in Memory must be 187 or fewer, or the copy runs past Memory(250).
+            ' Blocks are appended after any partial record left from the previous block.
             For I = 0 To 63
                 Memory(MemoryEnd + I) = TempByte(I)
             Next I

@@ -25,6 +25,21 @@ Public Class DeviceTests
                        Ui.Click(p.CmdRead)
                        Assert.Equal("Read Decoder Memory OK!", Ui.Messages(1))
                        Assert.Equal(records, p.TxtMemory.Lines.Take(3).ToArray())
+
+                       Ui.Answer("Yes", "Cancel")
+                       p.Close()
+                       Assert.False(p.IsDisposed)
+                       Dim saved = TempFile("read.txt")
+                       Ui.Answer(saved)
+                       Ui.Click(p.cmdSaveAs)
+                       Assert.Equal(records, File.ReadAllLines(saved).Take(3).ToArray())
+                       File.Delete(saved)
+                       Directory.CreateDirectory(saved)
+                       p.TxtMemory.AppendText("MORE")
+                       Ui.Answer("Yes", "OK")
+                       p.Close()
+                       Directory.Delete(saved)
+                       Assert.False(p.IsDisposed)
                        Ui.Answer("No")
                        p.Close()
                    End Sub)
@@ -58,7 +73,10 @@ Public Class DeviceTests
                                                        Dim block(64) As Byte
                                                        block(0) = 5
                                                        block(64) = 1
-                                                       device.Write(block, 0, 65)
+                                                       device.Write(block, 0, 30)
+                                                       device.Flush()
+                                                       Threading.Thread.Sleep(300)
+                                                       device.Write(block, 30, 35)
                                                        device.Flush()
                                                        reply = device.ReadByte()
                                                    End Sub)
@@ -83,6 +101,9 @@ Public Class DeviceTests
                    Ui.Answer("OK", "OK")
                    Ui.Click(p.CmdRead)
                    Assert.Equal("COM2: not available.", Ui.Messages(1))
+                   Ui.Answer("OK", "OK")
+                   Ui.Click(p.cmdClear)
+                   Assert.Equal("COM2: not available.", Ui.Messages(3))
                    p.Close()
                End Sub)
     End Sub

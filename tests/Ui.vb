@@ -84,7 +84,8 @@ Friend Module Ui
             buttons.First(Function(b) b.Text = reply).PerformClick()
         Else
             dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = reply
-            buttons.First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+            Dim chosen = If(buttons.FirstOrDefault(Function(b) b.Text = reply), buttons.First(Function(b) b.Text = "Open" OrElse b.Text = "Save"))
+            chosen.PerformClick()
         End If
     End Sub
 End Module
