@@ -3,8 +3,7 @@
 ''' <summary>
 ''' Each radio group maps to a bit field in the parameter table. In every GetBit, GetDefaultBit and
 ''' SetBit call the first argument is the table offset (&amp;H10, &amp;H13 or &amp;H14) and the
-''' second is the mask. The variables paramValue and paramValueBit swap these roles from block to
-''' block, so read the constants, not the names.
+''' second is the mask.
 ''' </summary>
 Public Class CommParametersForm
 
@@ -124,54 +123,40 @@ Public Class CommParametersForm
     ''' table is left as it is.
     ''' </summary>
     Private Sub cmdDefault41_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDefault41.Click
-        Dim controlIndex, paramValueBit, paramValue As Byte
+        Dim controlIndex As Byte
 
         '----- RS232 Mode baud rate setting -----
-        paramValueBit = &HC    'b.2 b.3
-        paramValue = &H10    'b.4
         ' Baud rate sits in bits 2-3 of offset &H10. Dividing by &H4 gives an index of 0 to 3, so
         ' &H8 gives 2 (9600).
-        controlIndex = GetDefaultBit(paramValue, paramValueBit) \ &H4
+        controlIndex = GetDefaultBit(&H10, &HC) \ &H4    'b.2 b.3
         optCfg41A(controlIndex).Checked = True
         '----- RS232 Mode data bits setting -----
-        paramValue = &H8    'b.3
-        paramValueBit = &H13    'b.0 b.1 b.4
-        controlIndex = GetDefaultBit(paramValueBit, paramValue) \ &H8
+        controlIndex = GetDefaultBit(&H13, &H8) \ &H8    'b.3
         optCfg41B(controlIndex).Checked = True
 
         '----- RS232 Mode stop bits setting -----
-        paramValue = &H80    'b.7
-        paramValueBit = &H13    'b.0 b.1 b.4
-        controlIndex = GetDefaultBit(paramValueBit, paramValue) \ &H80
+        controlIndex = GetDefaultBit(&H13, &H80) \ &H80    'b.7
         ' Button 0 is labelled 2 Bits and button 1 is labelled 1 Bit, so a set bit 7 (&H80 \ &H80
         ' = 1) means one stop bit.
         optCfg41C(controlIndex).Checked = True
 
         '----- RS232 Mode parity bit setting -----
-        paramValue = &H70    'b.4 b.5 b.6
-        paramValueBit = &H13    'b.0 b.1 b.4
-        controlIndex = GetDefaultBit(paramValueBit, paramValue) \ &H10
+        controlIndex = GetDefaultBit(&H13, &H70) \ &H10    'b.4 b.5 b.6
         ' Parity None is stored with all three bits set (&H70 \ &H10 = 7), and 7 is mapped back to
         ' button 4.
         If controlIndex = 7 Then controlIndex = 4
         optCfg41D(controlIndex).Checked = True
 
         '----- RS232 Mode RTS/CTS setting -----
-        paramValue = &H8    'b.3
-        paramValueBit = &H14
-        controlIndex = GetDefaultBit(paramValueBit, paramValue) \ &H8
+        controlIndex = GetDefaultBit(&H14, &H8) \ &H8    'b.3
         optRTSCTS(controlIndex).Checked = True
 
         '----- RS232 Mode ACK/NAK setting -----
-        paramValue = &H10    'b.4
-        paramValueBit = &H14
-        controlIndex = GetDefaultBit(paramValueBit, paramValue) \ &H10
+        controlIndex = GetDefaultBit(&H14, &H10) \ &H10    'b.4
         optACKNCK(controlIndex).Checked = True
 
         '----- RS232 Mode XON/XOFF setting -----
-        paramValue = &H20    'b.5
-        paramValueBit = &H14
-        controlIndex = GetDefaultBit(paramValueBit, paramValue) \ &H20
+        controlIndex = GetDefaultBit(&H14, &H20) \ &H20    'b.5
         optXONXOFF(controlIndex).Checked = True
 
     End Sub
@@ -180,35 +165,27 @@ Public Class CommParametersForm
 #Region "Command Button 4 Set Default Click Event Procedure"
     Private Sub cmdDefault42_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDefault42.Click
         '----- Keybard Wedge Mode terminal select setting -----
-        Dim controlIndex, paramValueBit, paramValue As Byte
-        paramValueBit = &H10    'b.4
-        paramValue = &H3    'b.0 b.1
+        Dim controlIndex As Byte
         ' Terminal type uses bits 0-1, so the masked value is already the index and needs no
         ' division.
-        controlIndex = GetDefaultBit(paramValueBit, paramValue)
+        controlIndex = GetDefaultBit(&H10, &H3)    'b.0 b.1
 
         optCfg42A(controlIndex).Checked = True
 
         '----- Keybard Wedge Mode UPPER/lower case setting -----
-        paramValue = &H4    'b.2
-        paramValueBit = &H13    'b.0 b.1 b.4
-        controlIndex = GetDefaultBit(paramValueBit, paramValue) \ &H4
+        controlIndex = GetDefaultBit(&H13, &H4) \ &H4    'b.2
 
         ' optCfg42B(0) is the lower-case button and optCfg42B(1) is the upper-case one, so a set
         ' bit 2 means upper case.
         optCfg42B(controlIndex).Checked = True
 
         '----- Keybard Wedge Mode Send Characters by ALT Method -----
-        paramValue = &H40    'b.6
-        paramValueBit = &H14
-        controlIndex = GetDefaultBit(paramValueBit, paramValue) \ &H40
+        controlIndex = GetDefaultBit(&H14, &H40) \ &H40    'b.6
 
         optCfg42C(controlIndex).Checked = True
 
         '----- Keybard Wedge Mode Select Numerical Pad -----
-        paramValue = &H80    'b.7
-        paramValueBit = &H14
-        controlIndex = GetDefaultBit(paramValueBit, paramValue) \ &H80
+        controlIndex = GetDefaultBit(&H14, &H80) \ &H80    'b.7
 
         optCfg42D(controlIndex).Checked = True
 
@@ -218,18 +195,14 @@ Public Class CommParametersForm
 #Region "Command Button 4 Set Default Click Event Procedure"
     Private Sub cmdDefault43_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDefault43.Click
         '----- Output Characters Select terminator -----
-        Dim controlIndex, paramValueBit, paramValue As Byte
-        paramValueBit = &H14
-        paramValue = &H7    'b.0-b.2
+        Dim controlIndex As Byte
         ' The terminator index (0 to 6) sits unshifted in bits 0-2 of offset &H14.
-        controlIndex = GetDefaultBit(paramValueBit, paramValue)
+        controlIndex = GetDefaultBit(&H14, &H7)    'b.0-b.2
 
         optCfg43A(controlIndex).Checked = True
 
         '----- Output Characters Time-out Between Characters -----
-        paramValue = &H2    'b1
-        paramValueBit = &H13
-        controlIndex = GetDefaultBit(paramValueBit, paramValue) \ &H2
+        controlIndex = GetDefaultBit(&H13, &H2) \ &H2    'b1
 
         optCfg43B(controlIndex).Checked = True
 
@@ -239,8 +212,6 @@ Public Class CommParametersForm
 #Region "Form Load Procedure"
     Private Sub CommParametersForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim controlIndex As Byte
-        Dim paramValueBit As Byte
-        Dim paramValue As Byte
 
         loadflag = 2
 
@@ -250,88 +221,62 @@ Public Class CommParametersForm
         MDIMain.mnuConfigDefault.Enabled = False
 
         '----- RS232 Mode baud rate setting -----
-        paramValueBit = &HC    'b.2 b.3
-        paramValue = &H10    'b.4
         ' IsInitializing is already False here because the constructor clears it. Each Checked
         ' assignment that changes a button fires its handler, which writes back the value just
         ' read.
-        controlIndex = GetBit(paramValue, paramValueBit) \ &H4
+        controlIndex = GetBit(&H10, &HC) \ &H4    'b.2 b.3
 
         optCfg41A(controlIndex).Checked = True
 
         '----- RS232 Mode data bits setting -----
-        paramValue = &H8    'b.3
-        paramValueBit = &H13    'b.0 b.1 b.4
-        controlIndex = GetBit(paramValueBit, paramValue) \ &H8
+        controlIndex = GetBit(&H13, &H8) \ &H8    'b.3
 
         optCfg41B(controlIndex).Checked = True
 
         '----- RS232 Mode stop bits setting -----
-        paramValue = &H80    'b.7
-        paramValueBit = &H13    'b.0 b.1 b.4
-        controlIndex = GetBit(paramValueBit, paramValue) \ &H80
+        controlIndex = GetBit(&H13, &H80) \ &H80    'b.7
 
         optCfg41C(controlIndex).Checked = True
 
         '----- RS232 Mode parity bit setting -----
-        paramValue = &H70    'b.4 b.5 b.6
-        paramValueBit = &H13    'b.0 b.1 b.4
-        controlIndex = GetBit(paramValueBit, paramValue) \ &H10
+        controlIndex = GetBit(&H13, &H70) \ &H10    'b.4 b.5 b.6
         If controlIndex = 7 Then controlIndex = 4
         optCfg41D(controlIndex).Checked = True
 
         '----- RS232 Mode RTS/CTS setting -----
-        paramValue = &H8    'b.3
-        paramValueBit = &H14
-        controlIndex = GetBit(paramValueBit, paramValue) \ &H8
+        controlIndex = GetBit(&H14, &H8) \ &H8    'b.3
         optRTSCTS(controlIndex).Checked = True
 
         '----- RS232 Mode ACK/NAK setting -----
-        paramValue = &H10    'b.4
-        paramValueBit = &H14
-        controlIndex = GetBit(paramValueBit, paramValue) \ &H10
+        controlIndex = GetBit(&H14, &H10) \ &H10    'b.4
         optACKNCK(controlIndex).Checked = True
 
         '----- RS232 Mode XON/XOFF setting -----
-        paramValue = &H20    'b.5
-        paramValueBit = &H14
-        controlIndex = GetBit(paramValueBit, paramValue) \ &H20
+        controlIndex = GetBit(&H14, &H20) \ &H20    'b.5
         optXONXOFF(controlIndex).Checked = True
 
         '----- Keybard Wedge Mode terminal select setting -----
-        paramValueBit = &H10    'b.4
-        paramValue = &H3    'b.0 b.1
-        controlIndex = GetBit(paramValueBit, paramValue)
+        controlIndex = GetBit(&H10, &H3)    'b.0 b.1
         optCfg42A(controlIndex).Checked = True
 
         '----- Keybard Wedge Mode UPPER/lower case setting -----
-        paramValue = &H4    'b.2
-        paramValueBit = &H13    'b.0 b.1 b.4
-        controlIndex = GetBit(paramValueBit, paramValue) \ &H4
+        controlIndex = GetBit(&H13, &H4) \ &H4    'b.2
         optCfg42B(controlIndex).Checked = True
 
         '----- Keybard Wedge Mode Send Characters by ALT Method -----
-        paramValue = &H40    'b.6
-        paramValueBit = &H14
-        controlIndex = GetBit(paramValueBit, paramValue) \ &H40
+        controlIndex = GetBit(&H14, &H40) \ &H40    'b.6
         optCfg42C(controlIndex).Checked = True
 
         '----- Keybard Wedge Mode Select Numerical Pad -----
-        paramValue = &H80    'b.7
-        paramValueBit = &H14
-        controlIndex = GetBit(paramValueBit, paramValue) \ &H80
+        controlIndex = GetBit(&H14, &H80) \ &H80    'b.7
         optCfg42D(controlIndex).Checked = True
 
         '----- Output Characters Select terminator -----
-        paramValueBit = &H14
-        paramValue = &H7    'b.0-b.2
-        controlIndex = GetBit(paramValueBit, paramValue)
+        controlIndex = GetBit(&H14, &H7)    'b.0-b.2
         optCfg43A(controlIndex).Checked = True
 
         '----- Output Characters Time-out Between Characters -----
-        paramValue = &H2    'b1
-        paramValueBit = &H13
-        controlIndex = GetBit(paramValueBit, paramValue) \ &H2
+        controlIndex = GetBit(&H13, &H2) \ &H2    'b1
         optCfg43B(controlIndex).Checked = True
     End Sub
 #End Region
@@ -339,7 +284,7 @@ Public Class CommParametersForm
 #Region "Option 4 Form Close Event Procedure"
     Private Sub CommParametersForm_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
-        loadflag = False
+        loadflag = 0
 
         MDIMain.mnuConfigComm.Checked = False
         MDIMain.mnuConfigDefault.Enabled = True
@@ -404,7 +349,7 @@ Public Class CommParametersForm
 
     End Sub
 
-    Private Sub optCfg41C_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optCfg41C_1.CheckedChanged, optCfg41C_1.CheckedChanged
+    Private Sub optCfg41C_0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optCfg41C_0.CheckedChanged, optCfg41C_1.CheckedChanged
         Dim i As Integer
 
         If IsInitializing = True Then
