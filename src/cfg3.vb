@@ -46,40 +46,24 @@ Public Class cfg3
     End Sub
 
     Private Sub ChkRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkRead.Click
-        Dim tempRegister As Short
-        Dim tempBit As Short
-        Dim tempData As Short
-
         ' Click is raised after the box has toggled itself, so Checked already holds the new state
         ' to write into field 1 of register &H18.
         If ChkRead.Checked Then
-            tempRegister = &H18
-            tempBit = &H1
-            tempData = &H1
-            Call SetBit(tempRegister, tempBit, tempData)
+            Call SetBit(&H18, &H1, &H1)
         Else
-            tempRegister = &H18
-            tempBit = &H1
-            tempData = &H0
-            Call SetBit(tempRegister, tempBit, tempData)
+            Call SetBit(&H18, &H1, &H0)
         End If
 
     End Sub
 
     Private Sub cmdDefault31_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDefault31_2.Click
         Dim ctrlIndex As Byte
-        Dim targetRegister As Byte
-        Dim targetBit As Byte
 
         ' Reads the defaults of the same register fields that cfg3_Load reads.
-        targetRegister = &H16
-        targetBit = &H3
-        ctrlIndex = GetDefaultBit(targetRegister, targetBit)
+        ctrlIndex = GetDefaultBit(&H16, &H3)
         setOptCfgCtrl(ctrlIndex)
 
-        targetRegister = &H18
-        targetBit = &H1
-        ctrlIndex = GetDefaultBit(targetRegister, targetBit)
+        ctrlIndex = GetDefaultBit(&H18, &H1)
         SetChkReadCtrl(ctrlIndex)
 
     End Sub
@@ -95,8 +79,6 @@ Public Class cfg3
 
     Private Sub cfg3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim ctrlIndex As Byte
-        Dim targetRegister As Byte
-        Dim targetBit As Byte
 
 
         loadflag = 1
@@ -113,55 +95,27 @@ Public Class cfg3
 
         ' Setting Checked from code raises no Click event, so showing the stored values writes
         ' nothing back through SetBit.
-        targetRegister = &H16
-        targetBit = &H3
-        ctrlIndex = GetBit(targetRegister, targetBit)
+        ctrlIndex = GetBit(&H16, &H3)
         setOptCfgCtrl(ctrlIndex)
 
-        targetRegister = &H18
-        targetBit = &H1
-        ctrlIndex = GetBit(targetRegister, targetBit)
+        ctrlIndex = GetBit(&H18, &H1)
         SetChkReadCtrl(ctrlIndex)
 
 
     End Sub
 
     Private Sub optCFG3_1_0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optCFG3_1_0.Click
-        Dim tempRegister As Short
-        Dim tempBit As Short
-        Dim tempData As Short
-
-        tempRegister = &H16
-        tempBit = &H3
-        tempData = &H0
-
-        Call SetBit(tempRegister, tempBit, tempData)
+        Call SetBit(&H16, &H3, &H0)
 
     End Sub
 
     Private Sub optCFG3_1_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optCFG3_1_1.Click
-        Dim tempRegister As Short
-        Dim tempBit As Short
-        Dim tempData As Short
-
-        tempRegister = &H16
-        tempBit = &H3
-        tempData = &H1
-
-        Call SetBit(tempRegister, tempBit, tempData)
+        Call SetBit(&H16, &H3, &H1)
 
     End Sub
 
     Private Sub optCFG3_1_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optCFG3_1_2.Click
-        Dim tempRegister As Short
-        Dim tempBit As Short
-        Dim tempData As Short
-
-        tempRegister = &H16
-        tempBit = &H3
-        tempData = &H2
-
-        Call SetBit(tempRegister, tempBit, tempData)
+        Call SetBit(&H16, &H3, &H2)
 
 
     End Sub

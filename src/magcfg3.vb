@@ -14,42 +14,20 @@ Public Class magcfg3
 
     Private Sub ChkMSRMem_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkMSRMem.CheckedChanged
         If Not IsInitializing Then
-            Dim retValue As Short
-            Dim Offset As Short
-            Dim Bitfield As Short
-
             If ChkMSRMem.CheckState = CheckState.Checked Then
-                Offset = 25
-                Bitfield = 2
-                retValue = 2
-                Call config.SetBit(Offset, Bitfield, retValue)
+                Call config.SetBit(&H19, &H2, &H2)
             Else
-                Bitfield = 25
-                ' The variable names are swapped here, but the call still passes byte 25, mask 2
-                ' and value 0.
-                Offset = 2
-                retValue = 0
-                Call config.SetBit(Bitfield, Offset, retValue)
+                Call config.SetBit(&H19, &H2, 0)
             End If
         End If
     End Sub
 
     Private Sub ChkNotebook_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkNotebook.CheckedChanged
-        Dim retValue As Short
-        Dim Offset As Short
-        Dim Bitfield As Short
         If Not IsInitializing Then
             If ChkNotebook.CheckState = CheckState.Checked Then
-                Offset = 25
-                Bitfield = 8
-                retValue = 8
-                Call config.SetBit(Offset, Bitfield, retValue)
+                Call config.SetBit(&H19, &H8, &H8)
             Else
-                Bitfield = 25
-                ' As above, this still passes byte 25, mask 8 and value 0.
-                Offset = 8
-                retValue = 0
-                Call config.SetBit(Bitfield, Offset, retValue)
+                Call config.SetBit(&H19, &H8, 0)
             End If
         End If
     End Sub
@@ -58,13 +36,13 @@ Public Class magcfg3
         Dim Idx As Byte
         ' Bits &HC0 of byte &H1A hold the interface mode. Dividing by &H40 gives its index, so
         ' &H80 gives 2 (RS232 mode).
-        Idx = config.GetDefaultBit(&H1AS, &HC0) / &H40
+        Idx = config.GetDefaultBit(&H1A, &HC0) / &H40
         ' No button exists for index 3, so that value is shown as USB mode.
         If Idx = 3 Then Idx = 1
         Call SetoptCfg3_1(Idx)
         ' CheckState 0 is Unchecked and 1 is Checked, so &H2 / &H2 gives Checked.
-        ChkMSRMem.CheckState = config.GetDefaultBit(&H19S, &H2) / &H2
-        ChkNotebook.CheckState = config.GetDefaultBit(&H19S, &H8) / &H8
+        ChkMSRMem.CheckState = config.GetDefaultBit(&H19, &H2) / &H2
+        ChkNotebook.CheckState = config.GetDefaultBit(&H19, &H8) / &H8
     End Sub
     Private Sub magcfg3_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         config.loadflag = &H0
@@ -83,11 +61,11 @@ Public Class magcfg3
         txtUserName.Text = config.UserName
         txtDate.Text = config.BuildingDate
         txtDescription.Text = config.Description
-        Idx = config.GetBit(&H1AS, &HC0) / &H40
+        Idx = config.GetBit(&H1A, &HC0) / &H40
         If Idx = 3 Then Idx = 1
         Call SetoptCfg3_1(Idx)
-        ChkMSRMem.CheckState = config.GetBit(&H19S, &H2) / &H2
-        ChkNotebook.CheckState = config.GetBit(&H19S, &H8) / &H8
+        ChkMSRMem.CheckState = config.GetBit(&H19, &H2) / &H2
+        ChkNotebook.CheckState = config.GetBit(&H19, &H8) / &H8
     End Sub
 
 
@@ -108,31 +86,15 @@ Public Class magcfg3
     ''' This also runs for the button being cleared, since rb.Checked is not tested.
     ''' </summary>
     Private Sub optCFG3_1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optCFG3_1_1.CheckedChanged, optCFG3_1_2.CheckedChanged, optCFG3_1_0.CheckedChanged
-        Dim Tag As String
-        Dim retValue As Short
-        Dim Offset As Short
-        Dim Bitfield As Short
-
         If Not IsInitializing Then
             Dim rb As RadioButton = CType(sender, RadioButton)
-            Tag = CType(rb.Name, String)
-            Select Case Tag
+            Select Case rb.Name
                 Case optCFG3_1_0.Name
-                    Offset = &H1AS
-                    Bitfield = &HC0
-                    retValue = 0
-                    Call config.SetBit(Offset, Bitfield, retValue)
+                    Call config.SetBit(&H1A, &HC0, 0)
                 Case optCFG3_1_1.Name
-                    ' The names are reused. The call passes byte &H1A, mask &HC0 and value &H40.
-                    retValue = &H1AS
-                    Bitfield = &HC0
-                    Offset = &H40
-                    Call config.SetBit(retValue, Bitfield, Offset)
+                    Call config.SetBit(&H1A, &HC0, &H40)
                 Case optCFG3_1_2.Name
-                    retValue = &H1AS
-                    Bitfield = &HC0
-                    Offset = &H80
-                    Call config.SetBit(retValue, Bitfield, Offset)
+                    Call config.SetBit(&H1A, &HC0, &H80)
             End Select
         End If
     End Sub
