@@ -16,19 +16,14 @@ Public Class MDIMain
     End Sub
     Private Function InitWinIO() As Boolean
         Dim res As Boolean
-        Dim nIndex As Integer
-        Dim hModule As IntPtr
         Dim procAddr As IntPtr
         ' IntPtr.Size is 4 in a 32-bit process and 8 in a 64-bit one, so the library loaded
         ' matches the process bitness.
         If (IntPtr.Size = 4) Then
             hMod = LoadLibrary("WinIo32.dll")
-
-            nIndex = 0
         Else
             If (IntPtr.Size = 8) Then
                 hMod = LoadLibrary("WinIo64.dll")
-                nIndex = 1
             End If
         End If
         If (hMod = IntPtr.Zero) Then
@@ -37,19 +32,19 @@ Public Class MDIMain
         res = False
         procAddr = GetProcAddress(hMod, "InitializeWinIo")
         If (procAddr <> IntPtr.Zero) Then
-            Dim cou As Integer
-            cou = 0
+            Dim tries As Integer
+            tries = 0
             ' Initialization is tried up to 10 times with no delay between tries.
             Do
-                Dim InitializeWinIo As InitializeWinIoType = DirectCast(Marshal.GetDelegateForFunctionPointer(procAddr, GetType(InitializeWinIoType)), InitializeWinIoType)
+                Dim InitializeWinIo As InitializeWinIoType = Marshal.GetDelegateForFunctionPointer(Of InitializeWinIoType)(procAddr)
                 res = InitializeWinIo()
                 If (res) Then
                     Exit Do
                 End If
-                Dim ShutdownWinIo As ShutdownWinIoType = DirectCast(Marshal.GetDelegateForFunctionPointer(GetProcAddress(hMod, "ShutdownWinIo"), GetType(ShutdownWinIoType)), ShutdownWinIoType)
+                Dim ShutdownWinIo As ShutdownWinIoType = Marshal.GetDelegateForFunctionPointer(Of ShutdownWinIoType)(GetProcAddress(hMod, "ShutdownWinIo"))
                 ShutdownWinIo()
-                cou = cou + 1
-            Loop While cou < 10
+                tries = tries + 1
+            Loop While tries < 10
             If (res = False) Then
                 ' On failure the library is freed before returning, so hMod is left unused.
                 FreeLibrary(hMod)
@@ -66,7 +61,7 @@ Public Class MDIMain
         Try
             Dim procAddr As IntPtr = GetProcAddress(hMod, "ShutdownWinIo")
             If (procAddr <> IntPtr.Zero) Then
-                Dim ShutdownWinIo As ShutdownWinIoType = DirectCast(Marshal.GetDelegateForFunctionPointer(procAddr, GetType(ShutdownWinIoType)), ShutdownWinIoType)
+                Dim ShutdownWinIo As ShutdownWinIoType = Marshal.GetDelegateForFunctionPointer(Of ShutdownWinIoType)(procAddr)
                 ShutdownWinIo()
             End If
         Catch ex As Exception
@@ -78,18 +73,13 @@ Public Class MDIMain
 
     Private Function InitIODriver() As Boolean
         Dim res As Boolean
-        Dim nIndex As Integer
-        Dim hModule As IntPtr
         Dim procAddr As IntPtr
 
         ' Same bitness rule as InitWinIO: the InpOut library loaded must match the process.
         If (IntPtr.Size = 4) Then
             hMod = LoadLibrary("InpOut32.dll")
-            nIndex = 0
         ElseIf (IntPtr.Size = 8) Then
             hMod = LoadLibrary("InpOutx64.dll")
-
-            nIndex = 1
         End If
 
         If (hMod = IntPtr.Zero) Then
@@ -100,22 +90,19 @@ Public Class MDIMain
         procAddr = GetProcAddress(hMod, "IsInpOutDriverOpen")
 
         If (procAddr <> IntPtr.Zero) Then
-            Dim cou As Integer
-            cou = 0
+            Dim tries As Integer
+            tries = 0
             ' The driver state is polled up to 10 times with no delay; any True result counts as
             ' success.
             Do
-                Dim IsInpOutDriverOpen As IsInpOutDriverOpenType = _
-           DirectCast(Marshal.GetDelegateForFunctionPointer _
-           (procAddr, GetType(IsInpOutDriverOpenType)), _
-           IsInpOutDriverOpenType)
+                Dim IsInpOutDriverOpen As IsInpOutDriverOpenType = Marshal.GetDelegateForFunctionPointer(Of IsInpOutDriverOpenType)(procAddr)
 
                 res = IsInpOutDriverOpen()
                 If (res = True) Then
                     Exit Do
                 End If
-                cou = cou + 1
-            Loop While cou < 10
+                tries = tries + 1
+            Loop While tries < 10
             If (res = False) Then
                 FreeLibrary(hMod)
                 Return False
@@ -164,13 +151,10 @@ Public Class MDIMain
 
 
     Private Sub MDImain_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Dim sFilespec As String
-        Dim srclfl, userextn As String
-        Dim sCustomFileName As String
+        Dim firstLine As String
         Dim i As Integer
 
-        srclfl = ""
-        userextn = ""
+        firstLine = ""
         ' On failure the program keeps running; the message tells the user that only RS232
         ' transfers will work.
         If Not InitIODriver() Then
@@ -210,8 +194,8 @@ Public Class MDIMain
             GoTo No_Default_File
         End Try
 
-        FileSystem.Input(1, srclfl)
-        If srclfl <> "S64_Defaults" Then
+        FileSystem.Input(1, firstLine)
+        If firstLine <> "S64_Defaults" Then
             SetWandDefault()
             SetMCRDefault()
 
@@ -241,23 +225,22 @@ No_Default_File:
         Next i
 
         '讀取user.ini determine the customer version or Factory version or Nologo version
-        Dim CustomName As New StringBuilder(255)
-        Dim Customvstr As Integer
+        Dim userMode As New StringBuilder(255)
 
         ' The usermode key in user.ini picks the background: "0" uses customer.bmp, "1"
         ' factory.bmp, "2" nologo.bmp; any other value leaves no background image.
-        Customvstr = GetPrivateProfileString("usermode", "mode", "", CustomName, 256, My.Application.Info.DirectoryPath & "\user.ini")
+        GetPrivateProfileString("usermode", "mode", "", userMode, 256, My.Application.Info.DirectoryPath & "\user.ini")
 
-        sCustomFactory.Append(CustomName)
-        If CustomName.ToString() = "0" Then
+        sCustomFactory.Append(userMode)
+        If userMode.ToString() = "0" Then
             Me.BackgroundImageLayout = ImageLayout.None
             Me.BackgroundImage = Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "customer.bmp"))
         Else
-            If CustomName.ToString() = "1" Then
+            If userMode.ToString() = "1" Then
                 Me.BackgroundImageLayout = ImageLayout.None
                 Me.BackgroundImage = Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "factory.bmp"))
             End If
-            If CustomName.ToString() = "2" Then
+            If userMode.ToString() = "2" Then
                 Me.BackgroundImageLayout = ImageLayout.None
                 Me.BackgroundImage = Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "nologo.bmp"))
             End If
@@ -265,9 +248,9 @@ No_Default_File:
         ShowText2.Append("0")
         sDranovan.Append("0")
         '讀取 user.ini HID Time Test
-        Customvstr = GetPrivateProfileString("HIDTimeTest", "vTest", "", sTest, 4, My.Application.Info.DirectoryPath & "\user.ini")
-        Customvstr = GetPrivateProfileString("HIDTimeTest", "ShowText2", "", ShowText2, 256, My.Application.Info.DirectoryPath & "\user.ini")
-        Customvstr = GetPrivateProfileString("HIDTimeTest", "Dranovan", "", sDranovan, 4, My.Application.Info.DirectoryPath & "\user.ini")
+        GetPrivateProfileString("HIDTimeTest", "vTest", "", sTest, 4, My.Application.Info.DirectoryPath & "\user.ini")
+        GetPrivateProfileString("HIDTimeTest", "ShowText2", "", ShowText2, 256, My.Application.Info.DirectoryPath & "\user.ini")
+        GetPrivateProfileString("HIDTimeTest", "Dranovan", "", sDranovan, 4, My.Application.Info.DirectoryPath & "\user.ini")
 
         Me.MaximizeBox = False
 
@@ -337,19 +320,19 @@ No_Default_File:
     End Sub
 
     Public Sub mnuFileDefault_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuFileDefault.Click
-        Dim acctName, cfgname As String
+        Dim defaultsPath, defaultsHeader As String
         Dim i As Short
 
-        cfgname = "S64_Defaults"
+        defaultsHeader = "S64_Defaults"
         Try
-            acctName = My.Application.Info.DirectoryPath & "\defaults" 'Open input file.
-            FileSystem.FileOpen(1, acctName, OpenMode.Output)
+            defaultsPath = My.Application.Info.DirectoryPath & "\defaults"
+            FileSystem.FileOpen(1, defaultsPath, OpenMode.Output)
         Catch ex As Exception
             Exit Sub
         End Try
 
         'to put the string in input file
-        FileSystem.PrintLine(1, cfgname)
+        FileSystem.PrintLine(1, defaultsHeader)
         ' The file written here has the layout Load expects: the "S64_Defaults" line and then 85
         ' values, one per line.
         For i = 0 To 84
@@ -380,12 +363,10 @@ No_Default_File:
     Public Sub mnuFileHex_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuFileHex.Click
         On Error Resume Next
 
-        Dim snameh As String
-        Dim crctl, crcth As Byte
-        Dim x As Short
+        Dim hexFileName As String
         Dim ans As DialogResult
 
-        snameh = FileName
+        hexFileName = FileName
         CmDlgSave.Filter = "Config Setup Files(*.hex)|*.hex"
         CmDlgSave.FileName = ""
 
@@ -394,10 +375,10 @@ No_Default_File:
         CmDlgSave.OverwritePrompt = True
         ans = CmDlgSave.ShowDialog()
         If ans = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
-        snameh = CmDlgSave.FileName
+        hexFileName = CmDlgSave.FileName
         'to put the string in HEX file
 
-        FileSystem.FileOpen(1, snameh, OpenMode.Output)
+        FileSystem.FileOpen(1, hexFileName, OpenMode.Output)
         If Err.Number <> 0 Then
             MessageBox.Show(Err.Description, "Configuration Setup", MessageBoxButtons.OK)
             Exit Sub
@@ -407,8 +388,7 @@ No_Default_File:
 
 
 
-        Dim incswith As String = CfgHexLine()
-        FileSystem.PrintLine(1, incswith)
+        FileSystem.PrintLine(1, CfgHexLine())
 
         FileSystem.FileClose(1)
 
@@ -468,9 +448,7 @@ No_Default_File:
 
     Public Sub mnuFileOpen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuFileOpen.Click
         Dim ans As DialogResult
-        Dim strsplit() As String
-        Dim filexist As DialogResult
-        Dim temp As String = ""
+        Dim fileLines() As String
         Dim x As Integer
 
         '檢查組態參數是否有變更
@@ -495,35 +473,33 @@ No_Default_File:
         CmDlgOpen.CheckFileExists = True
         CmDlgOpen.CheckPathExists = True
 
-        filexist = CmDlgOpen.ShowDialog()
-
-        If filexist = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
+        If CmDlgOpen.ShowDialog() = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
 
         '讀取檔案
-        strsplit = File.ReadAllLines(CmDlgOpen.FileName, System.Text.Encoding.UTF8)
+        fileLines = File.ReadAllLines(CmDlgOpen.FileName, System.Text.Encoding.UTF8)
 
 
         '判斷所讀取的檔案是否為組態設定檔
         ' A file that is shorter than 92 lines or holds a table value outside 0-255 is refused too.
-        If strsplit.Length < 92 OrElse strsplit(0) <> "adan" OrElse Not strsplit.Skip(7).Take(85).All(Function(v) Byte.TryParse(v, 0)) Then
+        If fileLines.Length < 92 OrElse fileLines(0) <> "adan" OrElse Not fileLines.Skip(7).Take(85).All(Function(v) Byte.TryParse(v, 0)) Then
             MessageBox.Show("This File Is Not A Configuration Setup File", "Configuration Setup", MessageBoxButtons.OK)
             Exit Sub
         End If
         FileName = CmDlgOpen.FileName()
 
         '讀取檔案中的表頭參數
-        DeviceName = strsplit(1)
-        UserName = strsplit(2)
-        BuildingDate = strsplit(3)
-        Description = strsplit(4)
+        DeviceName = fileLines(1)
+        UserName = fileLines(2)
+        BuildingDate = fileLines(3)
+        Description = fileLines(4)
 
-        port = CInt(strsplit(5))
-        TransmitMode = CInt(strsplit(6))
+        port = CInt(fileLines(5))
+        TransmitMode = CInt(fileLines(6))
 
 
         '設定組態參數
         For x = 0 To 84
-            gintCfg(x) = CByte(strsplit(x + 7))
+            gintCfg(x) = CByte(fileLines(x + 7))
             ' Loading sets both arrays to the same values, so a freshly opened file counts as
             ' unchanged.
             gintCfg1(x) = gintCfg(x)
@@ -537,7 +513,6 @@ No_Default_File:
     Public Sub mnuFileSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuFileSave.Click
         On Error Resume Next
         Dim i As Short
-        Dim ans As DialogResult
         Dim titlestr As String
 
         ' "New File" is the name given by Load and New, so a file that was never saved goes
@@ -634,21 +609,20 @@ No_Default_File:
     End Sub
 
     Public Sub mnuHelpContents_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuHelpContents.Click
-        Dim x As Integer
-        Dim StuModel As New StringBuilder(256)
-        Dim StuVstr As Short = GetPrivateProfileString("usermode", "mode", "", StuModel, 256, My.Application.Info.DirectoryPath & "\user.ini")
+        Dim userMode As New StringBuilder(256)
+        GetPrivateProfileString("usermode", "mode", "", userMode, 256, My.Application.Info.DirectoryPath & "\user.ini")
         Dim command As String
         ' The help file follows the usermode key: "0" gives KS64C.chm, "1" gives KS64F.chm, and
         ' anything else, including a missing key, gives KS64N.chm.
-        If StuModel.ToString = "0" Then
+        If userMode.ToString = "0" Then
             command = "hh """ & My.Application.Info.DirectoryPath & "\KS64C.chm"""
-        ElseIf StuModel.ToString = "1" Then
+        ElseIf userMode.ToString = "1" Then
             command = "hh """ & My.Application.Info.DirectoryPath & "\KS64F.chm"""
         Else
             command = "hh """ & My.Application.Info.DirectoryPath & "\KS64N.chm"""
         End If
 
-        x = Shell(command, AppWinStyle.MaximizedFocus)
+        Shell(command, AppWinStyle.MaximizedFocus)
 
     End Sub
 

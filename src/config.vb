@@ -60,7 +60,7 @@ Public Module config
         If hMod = IntPtr.Zero Then Return False
         procAddr = GetProcAddress(hMod, "Out32")
         If procAddr = IntPtr.Zero Then Return False
-        Dim Out32 As Out32Type = DirectCast(Marshal.GetDelegateForFunctionPointer(procAddr, GetType(Out32Type)), Out32Type)
+        Dim Out32 As Out32Type = Marshal.GetDelegateForFunctionPointer(Of Out32Type)(procAddr)
         Out32(CShort(wPortAddr), CShort(dwPortVal))
         Return True
     End Function
@@ -69,32 +69,32 @@ Public Module config
     ''' The configuration frame as the line that File > Save As Hex writes; Transmit sends the same.
     ''' </summary>
     Public Function CfgHexLine() As String
-        Dim incswith As String
-        Dim crctl As Byte
+        Dim hexLine As String
+        Dim checkSum As Byte
         Dim x As Short
         ' Each line starts with this fixed prefix, then 85 two-digit hex values, then "03", then a
         ' two-digit hex checksum.
-        incswith = "020154"
+        hexLine = "020154"
         ' The checksum starts from the last prefix byte and XORs in each value, so the "02", "01"
         ' and trailing "03" are not part of it. For example, a first value of &H10 gives &H54 Xor
         ' &H10 = &H44.
-        crctl = &H54
+        checkSum = &H54
         For x = 0 To 84
-            crctl = crctl Xor gintCfg(x)
+            checkSum = checkSum Xor gintCfg(x)
             ' Hex drops leading zeros, so a value of 10 gives "A" and is padded to "0A"; this
             ' keeps every value exactly two characters wide.
             If Len(Hex(gintCfg(x))) = 1 Then
-                incswith = incswith & "0"
+                hexLine = hexLine & "0"
             End If
-            incswith = incswith & Hex(gintCfg(x))
+            hexLine = hexLine & Hex(gintCfg(x))
         Next
 
-        incswith = incswith & "03"
-        If Len(Hex(crctl)) = 1 Then
-            incswith = incswith & "0"
+        hexLine = hexLine & "03"
+        If Len(Hex(checkSum)) = 1 Then
+            hexLine = hexLine & "0"
         End If
-        incswith = incswith & Hex(crctl)
-        Return incswith
+        hexLine = hexLine & Hex(checkSum)
+        Return hexLine
     End Function
 
     ''' <summary>
