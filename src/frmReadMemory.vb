@@ -15,10 +15,9 @@ Public Class frmReadMemory
     ''' more block.
     ''' </summary>
     Dim Memory(318) As Byte
-    Dim InputPos As Byte
+    Dim ReplyStatus As Byte
     Dim MemoryEnd As Integer
-    Dim timeID As Integer
-    Dim keyID As Integer
+    Dim tickCount As Integer
     Dim ACK As Boolean
     Dim memFileName As String
     Dim oldStr As String
@@ -103,21 +102,21 @@ Public Class frmReadMemory
             cmdSaveAs.Enabled = False
             cmdClear.Enabled = False
             SerialPort1.Write(TempByte, 0, TempByte.Length)
-            timeID = 0
+            tickCount = 0
             Timer2.Interval = 3000
             Timer2.Enabled = True
-            InputPos = 0
+            ReplyStatus = 0
             ACK = False
             ' DataReceived never sets ACK, so this wait lasts until Timer2 fires after 3000 ms.
-            ' The outcome is then read from InputPos, where 0 means nothing arrived. Mono's
+            ' The outcome is then read from ReplyStatus, where 0 means nothing arrived. Mono's
             ' SerialPort raises no DataReceived, so the wait hands what arrives to it.
             Do While ACK = False
                 If SerialPort1.BytesToRead > 0 Then SerialPort1_DataReceived(SerialPort1, Nothing)
                 Application.DoEvents()
             Loop
             Timer2.Enabled = False
-            If InputPos <> 0 Then
-                If InputPos = 1 Or InputPos = 3 Then
+            If ReplyStatus <> 0 Then
+                If ReplyStatus = 1 Or ReplyStatus = 3 Then
                     MessageBox.Show("Clear Decoder Memory OK!", "Clear Memory Message", MessageBoxButtons.OK)
                 Else
                     MessageBox.Show("Clear Decoder Memory Failed!", "Clear Memory Message", MessageBoxButtons.OK)
@@ -143,7 +142,7 @@ Public Class frmReadMemory
             ' Timer1 writes these five characters to port &H60 on every tick, so cmdStr must hold
             ' at least five characters.
             cmdStr = "NNNNN"
-            timeID = 0
+            tickCount = 0
             Timer1.Interval = 150
             Timer1.Enabled = True
             CmdDisplay.Enabled = False
@@ -161,8 +160,8 @@ Public Class frmReadMemory
             Loop
             rnFlag = SetPortVal(&H21, &H0, 1)
             Timer1.Enabled = False
-            ' timeID above 15 means Timer1 ran out before an "S" arrived.
-            If timeID > 15 Then
+            ' tickCount above 15 means Timer1 ran out before an "S" arrived.
+            If tickCount > 15 Then
                 MsgBox("Time Out Error", MsgBoxStyle.OkOnly, "Clear Decoder Memory Message")
                 CmdRead.Enabled = True
                 CmdDisplay.Enabled = True
@@ -252,19 +251,19 @@ Public Class frmReadMemory
             ' character: "S" for the next block, "P" once the end record was seen, "E" on error.
             ' Anything but "S" ends the loop.
             For II = 0 To 30
-                timeID = 0
+                tickCount = 0
                 Timer2.Interval = 3000
                 Timer2.Enabled = True
-                InputPos = 0
+                ReplyStatus = 0
                 ACK = False
                 Do While ACK = False
                     If SerialPort1.BytesToRead > 0 Then SerialPort1_DataReceived(SerialPort1, Nothing)
                     Application.DoEvents()
                 Loop
                 Timer2.Enabled = False
-                If InputPos = 1 Then
+                If ReplyStatus = 1 Then
                     TempStr = "S"
-                ElseIf InputPos = 3 Then
+                ElseIf ReplyStatus = 3 Then
                     TempStr = "P"
                 Else
                     TempStr = "E"
@@ -272,12 +271,12 @@ Public Class frmReadMemory
                 ' Drop any unsent output so only the reply character goes out.
                 SerialPort1.DiscardOutBuffer()
                 SerialPort1.Write(TempStr)
-                If InputPos <> 1 Then
+                If ReplyStatus <> 1 Then
                     Exit For
                 End If
             Next II
-            If InputPos <> 0 Then
-                If InputPos = 1 Or InputPos = 3 Then
+            If ReplyStatus <> 0 Then
+                If ReplyStatus = 1 Or ReplyStatus = 3 Then
                     MessageBox.Show("   Read Decoder Memory OK!", "Read Memory Message", MessageBoxButtons.OK)
                 Else
                     MessageBox.Show("Read Decoder Memory Failed!", "Read Memory Message", MessageBoxButtons.OK)
@@ -298,7 +297,7 @@ Public Class frmReadMemory
             Text1.Focus()
             Text1.Text = ""
             cmdStr = "MMMMM"
-            timeID = 0
+            tickCount = 0
             Timer1.Interval = 150
             Timer1.Enabled = True
             CmdDisplay.Enabled = False
@@ -317,7 +316,7 @@ Public Class frmReadMemory
             rnFlag = SetPortVal(&H21, &H0, 1)
             Timer1.Enabled = False
 
-            If timeID > 15 Then
+            If tickCount > 15 Then
                 MessageBox.Show("Time Out Error", "Read Decoder Memory Message", MessageBoxButtons.OK)
                 CmdRead.Enabled = True
                 CmdDisplay.Enabled = True
@@ -331,7 +330,6 @@ Public Class frmReadMemory
             ' The memory is typed into the focused TxtMemory. The wait ends at 3000 characters or
             ' when Timer2 fires after 5000 ms, whichever comes first.
             ACK = False
-            keyID = 0
             Timer2.Interval = 5000
             Timer2.Enabled = True
             TxtMemory.Text = ""
@@ -563,10 +561,10 @@ Public Class frmReadMemory
     Private Sub Timer1_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Timer1.Tick
         Dim Index As Integer
         Dim TempByte As Byte
-        timeID = timeID + 1
+        tickCount = tickCount + 1
         ' Gives up on the 16th tick, about 16 × 150 ms = 2.4 s, and sets ACK so the waiting loop
         ' ends.
-        If timeID > 15 Or ACK Then
+        If tickCount > 15 Or ACK Then
             Timer1.Enabled = False
             ACK = True
             Exit Sub
@@ -613,14 +611,14 @@ Public Class frmReadMemory
         ReDim TempByte(ByteLen)
         SerialPort1.Read(TempByte, 0, TempByte.Length)
         ' In read mode each block is 64 data bytes followed by one byte chosen so that the XOR of
-        ' all 65 is zero. A nonzero result marks the block bad with InputPos 2.
+        ' all 65 is zero. A nonzero result marks the block bad with ReplyStatus 2.
         If UploadFlag Then
             CheckSum = 0
             For I = 0 To 64
                 CheckSum = CheckSum Xor TempByte(I)
             Next I
             If CheckSum <> 0 Then
-                InputPos = 2
+                ReplyStatus = 2
                 Exit Sub
             End If
             ' Blocks are appended after any partial record left from the previous block.
@@ -629,15 +627,15 @@ Public Class frmReadMemory
             Next I
             MemoryEnd = MemoryEnd + 64
             ' Memory(0) is the length of the first buffered record, counting the length byte
-            ' itself. If it equals exactly what is buffered, InputPos 1 asks for the next block
+            ' itself. If it equals exactly what is buffered, ReplyStatus 1 asks for the next block
             ' and the record is decoded once more data arrives.
             I = Memory(0)
             If CheckSum <> 0 Then
-                InputPos = 2
+                ReplyStatus = 2
                 Exit Sub
             End If
             If I = MemoryEnd Then
-                InputPos = 1
+                ReplyStatus = 1
                 Exit Sub
             End If
             ' Each pass takes one whole record from the front of Memory. Example with length 6:
@@ -667,23 +665,23 @@ Public Class frmReadMemory
                 Next ByteLen
                 MemoryEnd = MemoryEnd - I
                 I = Memory(0)
-                ' A length byte of 0 ends the data, and InputPos 3 makes the reader send "P" and
+                ' A length byte of 0 ends the data, and ReplyStatus 3 makes the reader send "P" and
                 ' stop.
                 If (I = 0) Then
-                    InputPos = 3
+                    ReplyStatus = 3
                     Exit Sub
                 End If
             Loop
-            ' A partial record remains, so InputPos 1 requests the next block.
-            InputPos = 1
+            ' A partial record remains, so ReplyStatus 1 requests the next block.
+            ReplyStatus = 1
             Exit Sub
         End If
         ' Outside read mode the reply to the clear command is judged by its first byte only, where
         ' &H7 means success.
         If TempByte(0) = &H7 Then
-            InputPos = 1
+            ReplyStatus = 1
         Else
-            InputPos = 2
+            ReplyStatus = 2
         End If
     End Sub
 
