@@ -526,7 +526,7 @@ No_Default_File:
 
         ' The magcfg6 page is closed before the values are written; keep this order so anything
         ' done as it closes happens before gintCfg is read.
-        If _ActiveChild.Name = "magcfg6" Then
+        If _ActiveChild IsNot Nothing AndAlso _ActiveChild.Name = "magcfg6" Then
 
             Call CloseActiveChildForm()
 

@@ -43,13 +43,26 @@ Public Class FileTests
                    Next
                    Assert.Equal("Configuration Setup: " & cfgFile, Main.Text)
 
+                   ' Open closed the page, so Save writes with none open and asks nothing: the OK
+                   ' queued here answers the next Save, which can't write over a directory.
+                   gintCfg(5) = 1
+                   Ui.Answer("OK")
+                   Main.mnuFileSave_Click(Main.mnuFileSave, EventArgs.Empty)
+                   Assert.Single(Ui.Messages)
+                   Assert.Equal("1", File.ReadAllLines(cfgFile)(12))
+                   Assert.Equal(92, File.ReadAllLines(cfgFile).Length)
+                   Assert.Equal(1, gintCfg1(5))
+
                    File.Delete(cfgFile)
                    Directory.CreateDirectory(cfgFile)
                    gintCfg(5) = 0
+                   Main.mnuFileSave_Click(Main.mnuFileSave, EventArgs.Empty)
+                   Assert.Equal(2, Ui.Messages.Count)
+                   Assert.Equal(1, gintCfg1(5))
                    Ui.Answer("Yes", "OK")
                    Main.mnuFileNew_Click(Nothing, EventArgs.Empty)
                    Directory.Delete(cfgFile)
-                   Assert.Equal(3, Ui.Messages.Count)
+                   Assert.Equal(4, Ui.Messages.Count)
                    Assert.NotEqual(gintCfg1(5), gintCfg(5))
                    Assert.Equal(cfgFile, FileName)
                End Sub)
